@@ -1,0 +1,57 @@
+Partial Class calculator
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pi3tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pi4tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pi6tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents sine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cosine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tangent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miscmenu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents deletetool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Ctool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cetool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents openmenu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents opentool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents recenttool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmptyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmptyToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmptyToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmptyToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmptyToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents clearrecent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents uniconbutton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tmrRECENT As System.Windows.Forms.Timer
+    Friend WithEvents savebutton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents ConvertOldvbtlogFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip2 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip3 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip4 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip5 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip6 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip7 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip8 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip9 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip10 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip11 As System.Windows.Forms.ToolTip
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker3 As System.ComponentModel.BackgroundWorker
+End Class
