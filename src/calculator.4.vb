@@ -47,7 +47,7 @@ Partial Public Class calculator
         ' E.
         EmptyToolStripMenuItem1.Text = EmptyToolStripMenuItem.Text
         EmptyToolStripMenuItem.Text = path
-        selpath = EmptyToolStripMenuItem2.Text
+        selpath = EmptyToolStripMenuItem.Text
     End Sub
     'empty 3
     Private Sub EmptyToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmptyToolStripMenuItem3.Click
@@ -77,7 +77,7 @@ Partial Public Class calculator
         EmptyToolStripMenuItem2.Text = EmptyToolStripMenuItem1.Text
         EmptyToolStripMenuItem1.Text = EmptyToolStripMenuItem.Text
         EmptyToolStripMenuItem.Text = path
-        selpath = EmptyToolStripMenuItem3.Text
+        selpath = EmptyToolStripMenuItem.Text
     End Sub
     'empty 4
     Private Sub EmptyToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmptyToolStripMenuItem4.Click
@@ -108,7 +108,7 @@ Partial Public Class calculator
         EmptyToolStripMenuItem2.Text = EmptyToolStripMenuItem1.Text
         EmptyToolStripMenuItem1.Text = EmptyToolStripMenuItem.Text
         EmptyToolStripMenuItem.Text = path
-        selpath = EmptyToolStripMenuItem4.Text
+        selpath = EmptyToolStripMenuItem.Text
     End Sub
     'clear
     Private Sub ClearToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearrecent.Click
@@ -127,27 +127,27 @@ Partial Public Class calculator
         save()
     End Sub
     'About button:
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         About.ShowDialog()
     End Sub
     'exit:
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Close()
     End Sub
     'MenuStrip2 functions:
     'clear log:
-    Private Sub ClearLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearLogToolStripMenuItem.Click
         ' Marks the log as saved so the cleared, empty log is not offered for saving. This item
         ' clears without asking, unlike the Clear item in the Log menu.
         TextBox4.Text = ""
         saved = True
     End Sub
     'save log dialog
-    Private Sub SaveLogToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveLogToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveLogToolStripMenuItem1.Click
         save()
     End Sub
     'load log
-    Private Sub LoadLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadLogToolStripMenuItem.Click
         OpenFileDialog1.ShowDialog()
     End Sub
     'copy all
@@ -164,11 +164,11 @@ Partial Public Class calculator
         saved = True
     End Sub
     'exit:
-    Private Sub ExitToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem2.Click
         End
     End Sub
     'help:
-    Private Sub HelpToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HelpToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem2.Click
         Help.ShowDialog()
     End Sub
     'AB#############################################################
@@ -453,7 +453,8 @@ Partial Public Class calculator
         open(OpenFileDialog1.FileName)
     End Sub
     '*.vbtlog
-    Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
+        selpath = SaveFileDialog1.FileName
         Try
             ' The file layout is a fixed header line, then the whole log, then a "Variables" line,
             ' then one variable per line. False overwrites any existing file, so this header write
@@ -471,7 +472,6 @@ Partial Public Class calculator
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Nothing)
         End Try
-        selpath = SaveFileDialog1.FileName
         savedexit = True
     End Sub
     'SET LANGUAGE

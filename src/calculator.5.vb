@@ -373,14 +373,14 @@ Partial Public Class calculator
     ''' The tray icon is hidden before End because End stops the process at once. Otherwise the icon
     ''' would stay in the notification area.
     ''' </summary>
-    Private Sub calculator_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub calculator_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         'Closes the application
         NotifyIcon1.Visible = False
         End
     End Sub
 #End Region
 
-    Private Sub calculator_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub calculator_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         'Minimizes to the notification area
         If Me.WindowState = FormWindowState.Minimized And My.Settings.tray = True Then
             Me.Hide()
@@ -393,7 +393,7 @@ Partial Public Class calculator
         End If
     End Sub
 
-    Private Sub calculator_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub calculator_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Recovery mode timer - interval
         If My.Settings.rec = True Then
             ' rectime must start with a positive number of milliseconds. Val("1500ms") gives 1500,
@@ -456,7 +456,7 @@ Partial Public Class calculator
     ''' Settings are saved twice. The first save stores dwnl before anything below can stop the
     ''' process with End. The second save stores the recent-file list.
     ''' </summary>
-    Private Sub calculator_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub calculator_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         My.Settings.dwnl = False
 
         My.Settings.Save()

@@ -1,0 +1,18 @@
+Public Class Power
+    Private Sub Power_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        TextBox1.Text = ""
+        TextBox1.Select()
+    End Sub
+
+    'OK: the exponent goes to My.Settings.Power, which dop2 reads after the dialog closes.
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        My.Settings.Power = Val(TextBox1.Text)
+        Me.Close()
+    End Sub
+
+    'Cancel: dop2 sees PwrCancel, clears it and changes nothing.
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        My.Settings.PwrCancel = True
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,18 @@
+Public Class Root
+    Private Sub Root_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        TextBox1.Text = ""
+        TextBox1.Select()
+    End Sub
+
+    'OK: the degree goes to My.Settings.Root, which dosrt reads after the dialog closes.
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        My.Settings.Root = Val(TextBox1.Text)
+        Me.Close()
+    End Sub
+
+    'Cancel: sets RtCancel.
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        My.Settings.RtCancel = True
+        Me.Close()
+    End Sub
+End Class
