@@ -134,6 +134,9 @@ Partial Public Class calculator
         no_int = "No internet connction found!"
         up_to_date = "You are up to date"
         ds_not_exist = "The language file does not exist"
+        detect_msg = "A message box translation has been found beside this file, would you like to import it too?"
+        detect_trans = "An interface translation has been found beside this file, would you like to import it too?"
+        man_inst = "Please download and install the new version manually"
 
         My.Settings.msg_lang = "English"
     End Sub

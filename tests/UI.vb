@@ -14,6 +14,7 @@ Friend Module UI
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Answers As New Queue(Of String)
     Public ReadOnly Dialogs As New Queue(Of Action(Of Form))
+    Private driveFailure As ExceptionDispatchInfo
 
     Public ReadOnly Property Forms As Global.ZalvaTix.My.MyProject.MyForms
         Get
@@ -59,6 +60,8 @@ Friend Module UI
                     failure = ExceptionDispatchInfo.Capture(ex)
                 End Try
             End Sub))
+        If failure Is Nothing Then failure = driveFailure
+        driveFailure = Nothing
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
@@ -129,7 +132,15 @@ Friend Module UI
             ElseIf f.Modal And Dialogs.Count > 0 Then
                 handled.Add(f)
                 Dim drive = Dialogs.Dequeue()
-                host.BeginInvoke(New MethodInvoker(Sub() drive(f)))
+                host.BeginInvoke(New MethodInvoker(Sub()
+                                                       Try
+                                                           drive(f)
+                                                       Catch ex As Exception
+                                                           driveFailure = ExceptionDispatchInfo.Capture(ex)
+                                                           f.Close()
+                                                       End Try
+                                                       handled.Remove(f)
+                                                   End Sub))
                 Return
             End If
         Next
