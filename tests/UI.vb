@@ -127,12 +127,12 @@ Friend Module UI
                 Dim choice = buttons.FirstOrDefault(Function(b) b.Text = answer)
                 If choice Is Nothing Then choice = buttons.FirstOrDefault(Function(b) b.Text = "OK" Or b.Text = "No")
                 If choice Is Nothing Then choice = buttons.Last()
-                host.BeginInvoke(New MethodInvoker(Sub() choice.PerformClick()))
+                f.BeginInvoke(New MethodInvoker(Sub() choice.PerformClick()))
                 Return
             ElseIf f.Modal And Dialogs.Count > 0 Then
                 handled.Add(f)
                 Dim drive = Dialogs.Dequeue()
-                host.BeginInvoke(New MethodInvoker(Sub()
+                f.BeginInvoke(New MethodInvoker(Sub()
                                                        Try
                                                            drive(f)
                                                        Catch ex As Exception

@@ -1,0 +1,65 @@
+'The first-start wizard and the splash's start-up work.
+<Collection("UI")>
+Public Class StartTests
+
+    Private Shared Sub StartFromSplash()
+        Settings.Save()
+        Forms.Splash = Nothing
+        Forms.Splash.Show()
+        Assert.True(WaitFor(Function() Calc.Visible And Not Forms.Splash.Visible, 30))
+    End Sub
+
+    <Fact>
+    Public Sub Wizard_FinishStoresTheBoxesAndClosingWithoutFinishDoesNot()
+        Run(Sub()
+                Fresh()
+                Settings.update = True
+                Settings.tray = True
+                Dialogs.Enqueue(Sub(f)
+                                    Dim w = CType(f, Wizard)
+                                    Assert.True(w.CheckBox1.Checked)
+                                    w.CheckBox1.Checked = False
+                                    w.Close()
+                                End Sub)
+                Forms.Wizard.ShowDialog()
+                Assert.True(Settings.update)
+                Dialogs.Enqueue(Sub(f)
+                                    Dim w = CType(f, Wizard)
+                                    w.CheckBox1.Checked = False
+                                    w.CheckBox6.Checked = False
+                                    w.Button1.PerformClick()
+                                End Sub)
+                Forms.Wizard.ShowDialog()
+                Assert.False(Settings.update)
+                Assert.False(Settings.tray)
+                Settings.tray = True
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Splash_FirstStartShowsTheWizardAndSetsFrst_ThenAStartWithTipsOffDisablesThem()
+        Run(Sub()
+                Fresh()
+                Calc.Hide()
+                Settings.Frst = False
+                Settings.update = False
+                Settings.splash = False
+                Dim wizard As Boolean
+                Dialogs.Enqueue(Sub(f)
+                                    wizard = TypeOf f Is Wizard
+                                    CType(f.Controls("Button1"), Button).PerformClick()
+                                End Sub)
+                StartFromSplash()
+                Assert.True(wizard)
+                Assert.True(Settings.Frst)
+                Assert.False(Settings.show)
+                Calc.Hide()
+                Settings.tips = False
+                StartFromSplash()
+                Assert.False(Calc.ToolTip11.Active)
+                Settings.tips = True
+                Settings.splash = True
+                Calc.ToolTip11.Active = True
+            End Sub)
+    End Sub
+End Class
