@@ -1,6 +1,14 @@
 Imports System.Net
 Public Class Splash
     Public WithEvents w As New WebClient
+    'The calculator window of the thread that opens this form. The BackgroundWorkers run on other
+    'threads, where the default instance would be another window that is never shown.
+    Private ReadOnly mainWindow As calculator = My.Forms.calculator
+    Private ReadOnly Property calculator As calculator
+        Get
+            Return mainWindow
+        End Get
+    End Property
     Private Sub Splash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Control.CheckForIllegalCrossThreadCalls = False
         If My.Settings.splash = True Then
@@ -37,11 +45,11 @@ Public Class Splash
                         If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") = True Then
                             My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                         End If
-                        w.DownloadFile(New Uri("https://updates.example/Calculator/Version.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
+                        w.DownloadFile(New Uri(My.Settings.UpdateUrl & "Version.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                         'compare
                         If My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") > My.Settings.Version Then
                             'update available
-                            w.DownloadFile(New Uri("https://updates.example/Calculator/changelog.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt")
+                            w.DownloadFile(New Uri(My.Settings.UpdateUrl & "changelog.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt")
                             If MsgBox(calculator.cur_ver & My.Settings.Version & vbNewLine & calculator.lat_ver & My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") & vbNewLine & calculator.wts_new & vbNewLine & My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt") & vbNewLine & vbNewLine & calculator.download_conf, MsgBoxStyle.YesNo + MsgBoxStyle.Information) = MsgBoxResult.Yes Then
                                 My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                                 My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt")
@@ -49,7 +57,7 @@ Public Class Splash
                                     My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
                                 End If
                                 Label1.Text = "Downloading the update..."
-                                w.DownloadFile(New Uri("https://updates.example/Calculator/Calculator.exe"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
+                                w.DownloadFile(New Uri(My.Settings.UpdateUrl & "Calculator.exe"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
                                 Label1.Text = "Download complete!"
                                 If MsgBox(calculator.download_comp & vbNewLine & calculator.inst, MsgBoxStyle.YesNo + MsgBoxStyle.Information, calculator.download_comp) = vbYes Then
                                     Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
@@ -88,7 +96,7 @@ Public Class Splash
                                 MsgBox(ex.Message, MsgBoxStyle.Critical)
                                 Label1.Text = "Error"
                                 MsgBox(calculator.man_inst, MsgBoxStyle.Information)
-                                Process.Start("https://updates.example/Calculator/calculator.exe")
+                                Process.Start(My.Settings.UpdateUrl & "calculator.exe")
                             End If
                         Catch ex2 As Exception
 

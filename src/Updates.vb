@@ -1,4 +1,12 @@
 Public Class Updates
+    'The calculator window of the thread that opens this form. The BackgroundWorkers run on other
+    'threads, where the default instance would be another window that is never shown.
+    Private ReadOnly mainWindow As calculator = My.Forms.calculator
+    Private ReadOnly Property calculator As calculator
+        Get
+            Return mainWindow
+        End Get
+    End Property
     Private Sub Updates_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If My.Settings.dwnl Then
             Try
@@ -28,7 +36,7 @@ Public Class Updates
                 If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") Then
                     My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                 End If
-                d.DownloadFile(New Uri("https://updates.example/Calculator/Version.txt"), _
+                d.DownloadFile(New Uri(My.Settings.UpdateUrl & "Version.txt"), _
                                Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                 Label1.Text = "Checking version..."
                 checktxt()
@@ -57,7 +65,7 @@ Public Class Updates
                 My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                 Me.Close()
             Else
-                d.DownloadFile(New Uri("https://updates.example/Calculator/changelog.txt"), _
+                d.DownloadFile(New Uri(My.Settings.UpdateUrl & "changelog.txt"), _
                                Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt")
                 Label1.Text = "A new version is available"
                 My.Settings.available = True
@@ -110,7 +118,7 @@ Public Class Updates
             Do Until Me.Height = 110
                 Me.Height += 1
             Loop
-            download.DownloadFileAsync(New Uri("https://updates.example/Calculator/Calculator.exe"), _
+            download.DownloadFileAsync(New Uri(My.Settings.UpdateUrl & "Calculator.exe"), _
                                   Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
         Catch ex As Exception
             If ex.Message = "The request was aborted: The request was canceled." Then
@@ -119,7 +127,7 @@ Public Class Updates
                 Label1.Text = "Error"
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
                 MsgBox(calculator.man_inst, MsgBoxStyle.Information)
-                Process.Start("https://updates.example/Calculator/calculator.exe")
+                Process.Start(My.Settings.UpdateUrl & "calculator.exe")
                 Me.Close()
             End If
         End Try
@@ -145,7 +153,7 @@ Public Class Updates
                 Label1.Text = "Error"
                 MsgBox(calculator.invalid, MsgBoxStyle.Critical)
                 MsgBox(calculator.man_inst, MsgBoxStyle.Information)
-                Process.Start("https://updates.example/Calculator/calculator.exe")
+                Process.Start(My.Settings.UpdateUrl & "calculator.exe")
                 Me.Close()
             End If
         Catch ex As Exception
@@ -155,7 +163,7 @@ Public Class Updates
                 Label1.Text = "Error"
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
                 MsgBox(calculator.man_inst, MsgBoxStyle.Information)
-                Process.Start("https://updates.example/Calculator/calculator.exe")
+                Process.Start(My.Settings.UpdateUrl & "calculator.exe")
                 Me.Close()
             End If
         End Try

@@ -54,6 +54,7 @@ Public Class StartTests
                 Assert.True(Settings.Frst)
                 Assert.False(Settings.show)
                 Calc.Hide()
+                Calc.ToolTip11.Active = True
                 Settings.tips = False
                 StartFromSplash()
                 Assert.False(Calc.ToolTip11.Active)

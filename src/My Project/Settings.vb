@@ -7,7 +7,7 @@ Namespace My
         'the save keeps them.
         Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.SettingsSaving
             For Each setting As Global.System.Configuration.SettingsProperty In Me.Properties
-                Me(setting.Name) = Me(setting.Name)
+                If setting.Attributes.Contains(GetType(Global.System.Configuration.UserScopedSettingAttribute)) Then Me(setting.Name) = Me(setting.Name)
             Next
         End Sub
     End Class
