@@ -227,17 +227,17 @@ Public Class Unicon
                         If ComboBox3.SelectedIndex = 0 Then
                             ' 1 grade is 0.9 degree (360/400); 100 grade gives 90.
                             TextBox2.Text = Val(TextBox1.Text * 0.90000000000000000000000)
-                        ElseIf ComboBox3.SelectedIndex = 1 Then
-                            TextBox2.Text = Val(TextBox1.Text * 0.0157079632679490000000)
                         ElseIf ComboBox3.SelectedIndex = 2 Then
+                            TextBox2.Text = Val(TextBox1.Text * 0.0157079632679490000000)
+                        ElseIf ComboBox3.SelectedIndex = 1 Then
                             TextBox2.Text = TextBox1.Text
                         End If
                     ElseIf ComboBox2.SelectedIndex = 2 Then
                         If ComboBox3.SelectedIndex = 0 Then
                             TextBox2.Text = Val(TextBox1.Text * 57.295779513082)
-                        ElseIf ComboBox3.SelectedIndex = 1 Then
-                            TextBox2.Text = TextBox1.Text
                         ElseIf ComboBox3.SelectedIndex = 2 Then
+                            TextBox2.Text = TextBox1.Text
+                        ElseIf ComboBox3.SelectedIndex = 1 Then
                             TextBox2.Text = Val(TextBox1.Text * 63.6619772367580000)
                         End If
                     End If
@@ -353,9 +353,9 @@ Public Class Unicon
                             TextBox2.Text = Val(TextBox1.Text * 0.00000003937007874015748)
                         ElseIf ComboBox3.SelectedIndex = 6 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.000000003280839895013123)
-                        ElseIf ComboBox3.SelectedIndex = 8 Then
+                        ElseIf ComboBox3.SelectedIndex = 7 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.000000000000621371192237334)
-                        ElseIf ComboBox3.SelectedIndex = 9 Then
+                        ElseIf ComboBox3.SelectedIndex = 8 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.000000001093613298337708)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 1 Then
@@ -373,9 +373,9 @@ Public Class Unicon
                             TextBox2.Text = Val(TextBox1.Text * 0.0393700787401575)
                         ElseIf ComboBox3.SelectedIndex = 6 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.0032808398950131)
-                        ElseIf ComboBox3.SelectedIndex = 8 Then
+                        ElseIf ComboBox3.SelectedIndex = 7 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.000000621371192237334)
-                        ElseIf ComboBox3.SelectedIndex = 9 Then
+                        ElseIf ComboBox3.SelectedIndex = 8 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.0010936132983377)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 2 Then
@@ -393,9 +393,9 @@ Public Class Unicon
                             TextBox2.Text = Val(TextBox1.Text * 0.3937007874015748)
                         ElseIf ComboBox3.SelectedIndex = 6 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.0328083989501312)
-                        ElseIf ComboBox3.SelectedIndex = 8 Then
+                        ElseIf ComboBox3.SelectedIndex = 7 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.00000621371192237334)
-                        ElseIf ComboBox3.SelectedIndex = 9 Then
+                        ElseIf ComboBox3.SelectedIndex = 8 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.0109361329833771)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 3 Then
@@ -414,9 +414,9 @@ Public Class Unicon
                             TextBox2.Text = Val(TextBox1.Text * 39.37007874015748)
                         ElseIf ComboBox3.SelectedIndex = 6 Then
                             TextBox2.Text = Val(TextBox1.Text * 3.280839895013123)
-                        ElseIf ComboBox3.SelectedIndex = 8 Then
+                        ElseIf ComboBox3.SelectedIndex = 7 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.000621371192237334)
-                        ElseIf ComboBox3.SelectedIndex = 9 Then
+                        ElseIf ComboBox3.SelectedIndex = 8 Then
                             TextBox2.Text = Val(TextBox1.Text * 1.093613298337708)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 4 Then
@@ -434,9 +434,9 @@ Public Class Unicon
                             TextBox2.Text = Val(TextBox1.Text * 39370.07874015748)
                         ElseIf ComboBox3.SelectedIndex = 6 Then
                             TextBox2.Text = Val(TextBox1.Text * 3280.839895013123)
-                        ElseIf ComboBox3.SelectedIndex = 8 Then
+                        ElseIf ComboBox3.SelectedIndex = 7 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.621371192237334)
-                        ElseIf ComboBox3.SelectedIndex = 9 Then
+                        ElseIf ComboBox3.SelectedIndex = 8 Then
                             TextBox2.Text = Val(TextBox1.Text * 1093.613298337708)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 5 Then
@@ -455,9 +455,9 @@ Public Class Unicon
                             TextBox2.Text = Val(TextBox1.Text * 1)
                         ElseIf ComboBox3.SelectedIndex = 6 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.0833333333333333)
-                        ElseIf ComboBox3.SelectedIndex = 8 Then
+                        ElseIf ComboBox3.SelectedIndex = 7 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.00001578282828282828)
-                        ElseIf ComboBox3.SelectedIndex = 9 Then
+                        ElseIf ComboBox3.SelectedIndex = 8 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.0277777777777778)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 6 Then
@@ -476,9 +476,9 @@ Public Class Unicon
                             TextBox2.Text = Val(TextBox1.Text * 12)
                         ElseIf ComboBox3.SelectedIndex = 6 Then
                             TextBox2.Text = Val(TextBox1.Text * 1)
-                        ElseIf ComboBox3.SelectedIndex = 8 Then
+                        ElseIf ComboBox3.SelectedIndex = 7 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.0001893939393939394)
-                        ElseIf ComboBox3.SelectedIndex = 9 Then
+                        ElseIf ComboBox3.SelectedIndex = 8 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.3333333333333333)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 7 Then
@@ -495,10 +495,10 @@ Public Class Unicon
                         ElseIf ComboBox3.SelectedIndex = 5 Then
                             TextBox2.Text = Val(TextBox1.Text * 63360)
                         ElseIf ComboBox3.SelectedIndex = 6 Then
-                            TextBox2.Text = Val(TextBox1.Text * 63360)
-                        ElseIf ComboBox3.SelectedIndex = 8 Then
+                            TextBox2.Text = Val(TextBox1.Text * 5280)
+                        ElseIf ComboBox3.SelectedIndex = 7 Then
                             TextBox2.Text = Val(TextBox1.Text * 1)
-                        ElseIf ComboBox3.SelectedIndex = 9 Then
+                        ElseIf ComboBox3.SelectedIndex = 8 Then
                             TextBox2.Text = Val(TextBox1.Text * 1760)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 8 Then
@@ -516,9 +516,9 @@ Public Class Unicon
                             TextBox2.Text = Val(TextBox1.Text * 36)
                         ElseIf ComboBox3.SelectedIndex = 6 Then
                             TextBox2.Text = Val(TextBox1.Text * 3)
-                        ElseIf ComboBox3.SelectedIndex = 8 Then
+                        ElseIf ComboBox3.SelectedIndex = 7 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.0005681818181818182)
-                        ElseIf ComboBox3.SelectedIndex = 9 Then
+                        ElseIf ComboBox3.SelectedIndex = 8 Then
                             TextBox2.Text = Val(TextBox1.Text * 1)
                         End If
                     End If
@@ -551,7 +551,7 @@ Public Class Unicon
                         End If
                     ElseIf ComboBox2.SelectedIndex = 2 Then
                         If ComboBox3.SelectedIndex = 0 Then
-                            TextBox2.Text = Val(TextBox1.Text * 10000000)
+                            TextBox2.Text = Val(TextBox1.Text * 1000000)
                         ElseIf ComboBox3.SelectedIndex = 1 Then
                             TextBox2.Text = Val(TextBox1.Text * 1000)
                         ElseIf ComboBox3.SelectedIndex = 2 Then
@@ -684,7 +684,7 @@ Public Class Unicon
                         ElseIf ComboBox3.SelectedIndex = 1 Then
                             TextBox2.Text = Val(TextBox1.Text * 2.589988110336)
                         ElseIf ComboBox3.SelectedIndex = 2 Then
-                            TextBox2.Text = Val(TextBox1.Text * 63.661977236758)
+                            TextBox2.Text = TextBox1.Text
                         End If
                     End If
                 ElseIf ComboBox1.SelectedIndex = 8 Then
@@ -692,23 +692,23 @@ Public Class Unicon
                         If ComboBox3.SelectedIndex = 0 Then
                             TextBox2.Text = TextBox1.Text
                         ElseIf ComboBox3.SelectedIndex = 1 Then
-                            TextBox2.Text = Val(TextBox1.Text * 33.8)
+                            TextBox2.Text = Val(TextBox1.Text * 1.8 + 32)
                         ElseIf ComboBox3.SelectedIndex = 2 Then
-                            TextBox2.Text = Val(TextBox1.Text + 274.15)
+                            TextBox2.Text = Val(TextBox1.Text + 273.15)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 1 Then
                         If ComboBox3.SelectedIndex = 0 Then
-                            TextBox2.Text = Val(TextBox1.Text * -17.2222222222222200000)
+                            TextBox2.Text = Val((TextBox1.Text - 32) / 1.8)
                         ElseIf ComboBox3.SelectedIndex = 1 Then
                             TextBox2.Text = Val(TextBox1.Text)
                         ElseIf ComboBox3.SelectedIndex = 2 Then
-                            TextBox2.Text = Val(TextBox1.Text * 255.9277777777778)
+                            TextBox2.Text = Val((TextBox1.Text - 32) / 1.8 + 273.15)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 2 Then
                         If ComboBox3.SelectedIndex = 0 Then
-                            TextBox2.Text = Val(TextBox1.Text * -272.15)
+                            TextBox2.Text = Val(TextBox1.Text - 273.15)
                         ElseIf ComboBox3.SelectedIndex = 1 Then
-                            TextBox2.Text = Val(TextBox1.Text * -457.87)
+                            TextBox2.Text = Val((TextBox1.Text - 273.15) * 1.8 + 32)
                         ElseIf ComboBox3.SelectedIndex = 2 Then
                             TextBox2.Text = Val(TextBox1.Text)
                         End If
@@ -731,7 +731,7 @@ Public Class Unicon
                         ElseIf ComboBox3.SelectedIndex = 1 Then
                             TextBox2.Text = Val(TextBox1.Text * 1)
                         ElseIf ComboBox3.SelectedIndex = 2 Then
-                            TextBox2.Text = Val(TextBox1.Text * 0.166666666666667)
+                            TextBox2.Text = Val(TextBox1.Text * 0.01666666666666667)
                         ElseIf ComboBox3.SelectedIndex = 3 Then
                             TextBox2.Text = Val(TextBox1.Text * 0.0002777777777777778)
                         End If
@@ -743,7 +743,7 @@ Public Class Unicon
                         ElseIf ComboBox3.SelectedIndex = 2 Then
                             TextBox2.Text = Val(TextBox1.Text * 1)
                         ElseIf ComboBox3.SelectedIndex = 3 Then
-                            TextBox2.Text = Val(TextBox1.Text * 0.166666666666667)
+                            TextBox2.Text = Val(TextBox1.Text * 0.01666666666666667)
                         End If
                     ElseIf ComboBox2.SelectedIndex = 3 Then
                         If ComboBox3.SelectedIndex = 0 Then
