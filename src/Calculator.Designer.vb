@@ -431,32 +431,32 @@ Partial Class calculator
         '
         Me.ListBox1.ContextMenuStrip = Me.LBox
         Me.ListBox1.FormattingEnabled = True
-        Me.ListBox1.Location = New System.Drawing.Point(380, 388)
+        Me.ListBox1.Location = New System.Drawing.Point(380, 448)
         Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(184, 108)
+        Me.ListBox1.Size = New System.Drawing.Size(184, 56)
         Me.ListBox1.TabIndex = 53
         '
         'Button36
         '
-        Me.Button36.Location = New System.Drawing.Point(474, 500)
+        Me.Button36.Location = New System.Drawing.Point(474, 508)
         Me.Button36.Name = "Button36"
-        Me.Button36.Size = New System.Drawing.Size(90, 26)
+        Me.Button36.Size = New System.Drawing.Size(90, 24)
         Me.Button36.TabIndex = 55
         Me.Button36.Text = "Delete Selected"
         '
         'Button35
         '
-        Me.Button35.Location = New System.Drawing.Point(380, 500)
+        Me.Button35.Location = New System.Drawing.Point(380, 508)
         Me.Button35.Name = "Button35"
-        Me.Button35.Size = New System.Drawing.Size(90, 26)
+        Me.Button35.Size = New System.Drawing.Size(90, 24)
         Me.Button35.TabIndex = 54
         Me.Button35.Text = "Add"
         '
         'Button37
         '
-        Me.Button37.Location = New System.Drawing.Point(380, 530)
+        Me.Button37.Location = New System.Drawing.Point(380, 534)
         Me.Button37.Name = "Button37"
-        Me.Button37.Size = New System.Drawing.Size(90, 26)
+        Me.Button37.Size = New System.Drawing.Size(90, 24)
         Me.Button37.TabIndex = 56
         Me.Button37.Text = "Clear"
         '
@@ -464,7 +464,7 @@ Partial Class calculator
         '
         Me.Button40.Location = New System.Drawing.Point(474, 560)
         Me.Button40.Name = "Button40"
-        Me.Button40.Size = New System.Drawing.Size(90, 26)
+        Me.Button40.Size = New System.Drawing.Size(90, 24)
         Me.Button40.TabIndex = 59
         Me.Button40.Text = "Add Result"
         '
@@ -472,15 +472,15 @@ Partial Class calculator
         '
         Me.Button39.Location = New System.Drawing.Point(380, 560)
         Me.Button39.Name = "Button39"
-        Me.Button39.Size = New System.Drawing.Size(90, 26)
+        Me.Button39.Size = New System.Drawing.Size(90, 24)
         Me.Button39.TabIndex = 58
         Me.Button39.Text = "Add Second Value"
         '
         'Button38
         '
-        Me.Button38.Location = New System.Drawing.Point(474, 530)
+        Me.Button38.Location = New System.Drawing.Point(474, 534)
         Me.Button38.Name = "Button38"
-        Me.Button38.Size = New System.Drawing.Size(90, 26)
+        Me.Button38.Size = New System.Drawing.Size(90, 24)
         Me.Button38.TabIndex = 57
         Me.Button38.Text = "Add First Value"
         '
@@ -1010,12 +1010,12 @@ Partial Class calculator
         '
         Me.TextBox4.BackColor = System.Drawing.SystemColors.Window
         Me.TextBox4.ContextMenuStrip = Me.Logg
-        Me.TextBox4.Location = New System.Drawing.Point(12, 388)
+        Me.TextBox4.Location = New System.Drawing.Point(12, 448)
         Me.TextBox4.Multiline = True
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.ReadOnly = True
         Me.TextBox4.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.TextBox4.Size = New System.Drawing.Size(360, 170)
+        Me.TextBox4.Size = New System.Drawing.Size(360, 110)
         Me.TextBox4.TabIndex = 50
         '
         'ToolTip12
@@ -1304,7 +1304,7 @@ Partial Class calculator
         '
         'GroupBox8
         '
-        Me.GroupBox8.Location = New System.Drawing.Point(380, 368)
+        Me.GroupBox8.Location = New System.Drawing.Point(380, 428)
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(184, 18)
         Me.GroupBox8.TabIndex = 52
@@ -1320,7 +1320,7 @@ Partial Class calculator
         '
         'GroupBox6
         '
-        Me.GroupBox6.Location = New System.Drawing.Point(12, 368)
+        Me.GroupBox6.Location = New System.Drawing.Point(12, 428)
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(360, 18)
         Me.GroupBox6.TabIndex = 49

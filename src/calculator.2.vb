@@ -4,7 +4,7 @@ Partial Public Class calculator
     ''' <summary>
     ''' This is cleared whenever a line is appended to the history in TextBox4.
     ''' </summary>
-    Public saved As Boolean
+    Public saved As Boolean = True
 
 
     'Führt Quadratwurzel aus
@@ -763,7 +763,7 @@ Partial Public Class calculator
     ''' These mark which operand receives typed digits and function results. The operator methods
     ''' keep at most one of them True.
     ''' </summary>
-    Public lbl1 As Boolean
+    Public lbl1 As Boolean = True
     Public lbl2 As Boolean
 
     ''' <summary>

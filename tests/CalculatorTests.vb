@@ -26,6 +26,13 @@ Public Class CalculatorTests
                 Assert.StartsWith("ZalvaTix 5.1", Calc.Text)
                 Calc.saved = False
                 Assert.True(WaitFor(Function() Calc.Text = "ZalvaTix 5.1(*)"))
+                'A window just started takes digits into its first operand and has nothing unsaved.
+                Dim started As New calculator()
+                started.Show()
+                Raise(started.TextBox1, "OnKeyPress", New KeyPressEventArgs("7"c))
+                Assert.Equal("7", started.TextBox1.Text)
+                Assert.True(WaitFor(Function() started.Text = "ZalvaTix 5.1"))
+                started.Hide()
             End Sub)
     End Sub
 
