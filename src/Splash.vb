@@ -2,10 +2,18 @@ Imports System.Net
 Public Class Splash
     Public WithEvents w As New WebClient
     'The calculator window of the thread that opens this form. The BackgroundWorkers run on other
-    'threads, where the default instance would be another window that is never shown.
+    'threads, where the default instance would be another window that is never shown. Its message
+    'texts are read here, as calculator_Load does, because the update check comes before its Load.
     Private ReadOnly mainWindow As calculator = My.Forms.calculator
     Private ReadOnly Property calculator As calculator
         Get
+            If mainWindow.cur_ver Is Nothing Then
+                If My.Settings.msg_lang = "English" Then
+                    mainWindow.msg_english()
+                Else
+                    mainWindow.imp_msg(Application.StartupPath + "\" + My.Settings.msg_lang + ".ini", My.Settings.msg_lang + ".ini", False, False)
+                End If
+            End If
             Return mainWindow
         End Get
     End Property

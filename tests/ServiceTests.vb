@@ -63,29 +63,36 @@ Public Class ServiceTests
             End Sub)
     End Sub
 
+    ''' <summary>Serves Version.txt (the given version) and changelog.txt on the update address of the test config.</summary>
+    Friend Shared Function ServeUpdates(ByVal version As Func(Of String)) As Net.HttpListener
+        'The test host does not read the update address from the test config: set it, also after a Reload.
+        Settings("UpdateUrl") = "http://127.0.0.1:28765/"
+        AddHandler Settings.SettingsLoaded, Sub() Settings("UpdateUrl") = "http://127.0.0.1:28765/"
+        Dim listener As New Net.HttpListener()
+        listener.Prefixes.Add(Settings.UpdateUrl)
+        listener.Start()
+        Dim serve As AsyncCallback = Nothing
+        serve = Sub(ar)
+                    Try
+                        Dim ctx = listener.EndGetContext(ar)
+                        Dim body = Text.Encoding.UTF8.GetBytes(If(ctx.Request.Url.AbsolutePath.EndsWith("Version.txt"), version(), "Faster keys"))
+                        ctx.Response.OutputStream.Write(body, 0, body.Length)
+                        ctx.Response.Close()
+                        listener.BeginGetContext(serve, Nothing)
+                    Catch ex As Exception
+                    End Try
+                End Sub
+        listener.BeginGetContext(serve, Nothing)
+        Return listener
+    End Function
+
     <Fact>
     Public Sub Updates_ComparesTheServersVersionWithTheProgramsOne()
         Run(Sub()
                 Fresh()
-                Dim listener As New Net.HttpListener()
-                Dim port = New Random().Next(20000, 40000)
-                listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
-                listener.Start()
                 Dim version = "5.1"
-                Dim serve As AsyncCallback = Nothing
-                serve = Sub(ar)
-                            Try
-                                Dim ctx = listener.EndGetContext(ar)
-                                Dim body = Text.Encoding.UTF8.GetBytes(If(ctx.Request.Url.AbsolutePath.EndsWith("Version.txt"), version, "Faster keys"))
-                                ctx.Response.OutputStream.Write(body, 0, body.Length)
-                                ctx.Response.Close()
-                                listener.BeginGetContext(serve, Nothing)
-                            Catch ex As Exception
-                            End Try
-                        End Sub
-                listener.BeginGetContext(serve, Nothing)
+                Dim listener = ServeUpdates(Function() version)
                 Try
-                    Settings("UpdateUrl") = "http://127.0.0.1:" & port & "/"
                     Settings.dwnl = False
                     Calc.ToolStripButton1.PerformClick()
                     Assert.Equal(New String() {"You are up to date"}, Messages.ToArray)

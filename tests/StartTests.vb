@@ -63,4 +63,23 @@ Public Class StartTests
                 Calc.ToolTip11.Active = True
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Splash_UpdateCheckAtStartOffersANewerVersionWithItsTexts()
+        Run(Sub()
+                Fresh()
+                Calc.Hide()
+                Settings.update = True
+                Dim listener = ServiceTests.ServeUpdates(Function() "6.0")
+                Try
+                    Answers.Enqueue("No")
+                    StartFromSplash()
+                    Assert.StartsWith("Your current version is5.1" & vbNewLine & "The latest version is6.0" & vbNewLine & "What's new:", Messages(0))
+                    Assert.True(Settings.available)
+                Finally
+                    listener.Close()
+                    Settings.update = False
+                End Try
+            End Sub)
+    End Sub
 End Class
