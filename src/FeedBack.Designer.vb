@@ -124,6 +124,7 @@ Partial Class FeedBack
         '
         'RadioButton1
         '
+        Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(0, 2)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(78, 20)
@@ -132,7 +133,8 @@ Partial Class FeedBack
         '
         'RadioButton2
         '
-        Me.RadioButton2.Location = New System.Drawing.Point(80, 2)
+        Me.RadioButton2.AutoSize = True
+        Me.RadioButton2.Location = New System.Drawing.Point(75, 2)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(78, 20)
         Me.RadioButton2.TabIndex = 9
@@ -140,7 +142,8 @@ Partial Class FeedBack
         '
         'RadioButton3
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(160, 2)
+        Me.RadioButton3.AutoSize = True
+        Me.RadioButton3.Location = New System.Drawing.Point(130, 2)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(78, 20)
         Me.RadioButton3.TabIndex = 10
@@ -148,7 +151,8 @@ Partial Class FeedBack
         '
         'RadioButton4
         '
-        Me.RadioButton4.Location = New System.Drawing.Point(240, 2)
+        Me.RadioButton4.AutoSize = True
+        Me.RadioButton4.Location = New System.Drawing.Point(190, 2)
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(78, 20)
         Me.RadioButton4.TabIndex = 11
@@ -156,7 +160,8 @@ Partial Class FeedBack
         '
         'RadioButton5
         '
-        Me.RadioButton5.Location = New System.Drawing.Point(320, 2)
+        Me.RadioButton5.AutoSize = True
+        Me.RadioButton5.Location = New System.Drawing.Point(275, 2)
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(78, 20)
         Me.RadioButton5.TabIndex = 12
@@ -184,6 +189,7 @@ Partial Class FeedBack
         '
         'RadioButton6
         '
+        Me.RadioButton6.AutoSize = True
         Me.RadioButton6.Location = New System.Drawing.Point(0, 2)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(78, 20)
@@ -192,7 +198,8 @@ Partial Class FeedBack
         '
         'RadioButton7
         '
-        Me.RadioButton7.Location = New System.Drawing.Point(80, 2)
+        Me.RadioButton7.AutoSize = True
+        Me.RadioButton7.Location = New System.Drawing.Point(75, 2)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(78, 20)
         Me.RadioButton7.TabIndex = 16
@@ -200,7 +207,8 @@ Partial Class FeedBack
         '
         'RadioButton8
         '
-        Me.RadioButton8.Location = New System.Drawing.Point(160, 2)
+        Me.RadioButton8.AutoSize = True
+        Me.RadioButton8.Location = New System.Drawing.Point(130, 2)
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(78, 20)
         Me.RadioButton8.TabIndex = 17
@@ -208,7 +216,8 @@ Partial Class FeedBack
         '
         'RadioButton9
         '
-        Me.RadioButton9.Location = New System.Drawing.Point(240, 2)
+        Me.RadioButton9.AutoSize = True
+        Me.RadioButton9.Location = New System.Drawing.Point(190, 2)
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(78, 20)
         Me.RadioButton9.TabIndex = 18
@@ -216,7 +225,8 @@ Partial Class FeedBack
         '
         'RadioButton10
         '
-        Me.RadioButton10.Location = New System.Drawing.Point(320, 2)
+        Me.RadioButton10.AutoSize = True
+        Me.RadioButton10.Location = New System.Drawing.Point(275, 2)
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(78, 20)
         Me.RadioButton10.TabIndex = 19
