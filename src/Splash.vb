@@ -4,17 +4,17 @@ Public Class Splash
     'The calculator window of the thread that opens this form. The BackgroundWorkers run on other
     'threads, where the default instance would be another window that is never shown. Its message
     'texts are read here, as calculator_Load does, because the update check comes before its Load.
-    Private ReadOnly mainWindow As calculator = My.Forms.calculator
+    Private ReadOnly mainForms As My.MyProject.MyForms = My.Forms
     Private ReadOnly Property calculator As calculator
         Get
-            If mainWindow.cur_ver Is Nothing Then
+            If mainForms.calculator.cur_ver Is Nothing Then
                 If My.Settings.msg_lang = "English" Then
-                    mainWindow.msg_english()
+                    mainForms.calculator.msg_english()
                 Else
-                    mainWindow.imp_msg(Application.StartupPath + "\" + My.Settings.msg_lang + ".ini", My.Settings.msg_lang + ".ini", False, False)
+                    mainForms.calculator.imp_msg(Application.StartupPath + "\" + My.Settings.msg_lang + ".ini", My.Settings.msg_lang + ".ini", False, False)
                 End If
             End If
-            Return mainWindow
+            Return mainForms.calculator
         End Get
     End Property
     Private Sub Splash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

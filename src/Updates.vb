@@ -1,10 +1,10 @@
 Public Class Updates
     'The calculator window of the thread that opens this form. The BackgroundWorkers run on other
     'threads, where the default instance would be another window that is never shown.
-    Private ReadOnly mainWindow As calculator = My.Forms.calculator
+    Private ReadOnly mainForms As My.MyProject.MyForms = My.Forms
     Private ReadOnly Property calculator As calculator
         Get
-            Return mainWindow
+            Return mainForms.calculator
         End Get
     End Property
     Private Sub Updates_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -49,7 +49,12 @@ Public Class StartTests
                                     wizard = TypeOf f Is Wizard
                                     CType(f.Controls("Button1"), Button).PerformClick()
                                 End Sub)
+                'The program's folder is the test runner's here; the library is deployed beside it.
+                Dim dll = IO.Path.Combine(Application.StartupPath, "WindowsFormsAero.dll")
+                IO.File.Delete(dll)
                 StartFromSplash()
+                Assert.Equal(IO.File.ReadAllBytes(GetType(WindowsFormsAero.LabeledDivider).Assembly.Location), IO.File.ReadAllBytes(dll))
+                IO.File.Delete(dll)
                 Assert.True(wizard)
                 Assert.True(Settings.Frst)
                 Assert.False(Settings.show)
