@@ -10,7 +10,7 @@ Public Class Root
         Me.Close()
     End Sub
 
-    'Cancel: sets RtCancel.
+    'Cancel: dosrt sees RtCancel, clears it and changes nothing.
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         My.Settings.RtCancel = True
         Me.Close()

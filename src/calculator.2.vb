@@ -21,6 +21,11 @@ Partial Public Class calculator
         ' The degree is read from My.Settings.Root after the dialog returns. For example, with
         ' Root 4 and 16 in the field, 16 ^ 0.25 gives 2.
         Root.ShowDialog()
+        ' The Root dialog sets this flag on cancel; as in dop2, nothing changes then.
+        If My.Settings.RtCancel = True Then
+            My.Settings.RtCancel = False
+            Exit Sub
+        End If
         ' The root of a result shown after equals becomes the new first operand, and the
         ' calculation starts over from operand one.
         If eq = True Then

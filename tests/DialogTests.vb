@@ -35,13 +35,17 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub Root_TakesTheRootOfTheActiveValue()
+    Public Sub Root_TakesTheRootOfTheActiveValueAndCancelChangesNothing()
         Run(Sub()
                 Fresh()
                 Keys("1", "6")
                 Answer("4")
                 Keys("y√x")
                 Assert.Equal("2", Calc.TextBox1.Text)
+                Answer("3", cancel:=True)
+                Calc.XToolStripMenuItem1.PerformClick()
+                Assert.Equal("2", Calc.TextBox1.Text)
+                Assert.False(Settings.RtCancel)
             End Sub)
     End Sub
 
