@@ -1,10 +1,14 @@
 Public Class Updates
-    'The calculator window of the thread that opens this form. The BackgroundWorkers run on other
+    'The calculator window of the thread that shows this form. The BackgroundWorkers run on other
     'threads, where the default instance would be another window that is never shown.
-    Private ReadOnly mainForms As My.MyProject.MyForms = My.Forms
     Private ReadOnly Property calculator As calculator
         Get
-            Return mainForms.calculator
+            If InvokeRequired Then
+                Dim window As calculator = Nothing
+                Invoke(New MethodInvoker(Sub() window = Me.calculator))
+                Return window
+            End If
+            Return My.Forms.calculator
         End Get
     End Property
     Private Sub Updates_Load(sender As Object, e As EventArgs) Handles MyBase.Load
