@@ -74,6 +74,9 @@ Public Class StartTests
         Run(Sub()
                 Fresh()
                 Calc.Hide()
+                Settings.Frst = True
+                Settings.show = False
+                Settings.splash = False
                 Settings.update = True
                 Dim listener = ServiceTests.ServeUpdates(Function() "6.0")
                 Try
