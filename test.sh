@@ -3,4 +3,4 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/ZalvaTix.Tests.vbproj
-MONO_IOMAP=all xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe "$PWD/tests/bin/Debug/net48/ZalvaTix.Tests.dll"
+MONO_IOMAP=all timeout 1200 xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe "$PWD/tests/bin/Debug/net48/ZalvaTix.Tests.dll"
