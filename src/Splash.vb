@@ -1,25 +1,10 @@
 Imports System.Net
 Public Class Splash
     Public WithEvents w As New WebClient
-    'The calculator window of the thread that shows this form. The BackgroundWorkers run on other
-    'threads, where the default instance would be another window that is never shown: the window is
-    'made, and its message texts read as calculator_Load does, on this form's thread, because the
-    'update check comes before its Load.
+    'The shown calculator window: the BackgroundWorkers run on other threads.
     Private ReadOnly Property calculator As calculator
         Get
-            If InvokeRequired Then
-                Dim window As calculator = Nothing
-                Invoke(New MethodInvoker(Sub() window = Me.calculator))
-                Return window
-            End If
-            If My.Forms.calculator.cur_ver Is Nothing Then
-                If My.Settings.msg_lang = "English" Then
-                    My.Forms.calculator.msg_english()
-                Else
-                    My.Forms.calculator.imp_msg(Application.StartupPath + "\" + My.Settings.msg_lang + ".ini", My.Settings.msg_lang + ".ini", False, False)
-                End If
-            End If
-            Return My.Forms.calculator
+            Return Global.ZalvaTix.calculator.shown(Me)
         End Get
     End Property
     Private Sub Splash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

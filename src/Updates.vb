@@ -1,14 +1,8 @@
 Public Class Updates
-    'The calculator window of the thread that shows this form. The BackgroundWorkers run on other
-    'threads, where the default instance would be another window that is never shown.
+    'The shown calculator window: the BackgroundWorkers run on other threads.
     Private ReadOnly Property calculator As calculator
         Get
-            If InvokeRequired Then
-                Dim window As calculator = Nothing
-                Invoke(New MethodInvoker(Sub() window = Me.calculator))
-                Return window
-            End If
-            Return My.Forms.calculator
+            Return Global.ZalvaTix.calculator.shown(Me)
         End Get
     End Property
     Private Sub Updates_Load(sender As Object, e As EventArgs) Handles MyBase.Load

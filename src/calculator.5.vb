@@ -396,7 +396,10 @@ Partial Public Class calculator
         End If
     End Sub
 
-    Private Sub calculator_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    ''' <summary>
+    ''' Starts or stops the recovery timer from the settings; Options calls it again after a save.
+    ''' </summary>
+    Public Sub rec_timer()
         'Recovery mode timer - interval
         If My.Settings.rec = True Then
             ' rectime must start with a positive number of milliseconds. Val("1500ms") gives 1500,
@@ -409,7 +412,12 @@ Partial Public Class calculator
             Timer8.Interval = 99999
             Timer8.Stop()
         End If
+    End Sub
 
+    ''' <summary>
+    ''' Reads the message texts of the chosen message language.
+    ''' </summary>
+    Public Sub load_msg()
         'Language message strings
         If My.Settings.msg_lang = "English" Then
             msg_english()
@@ -418,6 +426,27 @@ Partial Public Class calculator
             ' example, a setting of French reads French.ini from the startup folder.
             imp_msg(Application.StartupPath + "\" + My.Settings.msg_lang + ".ini", My.Settings.msg_lang + ".ini", False, False)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The shown window, reached from the thread of owner. Splash and Updates work in
+    ''' BackgroundWorkers, on threads where the default instance would be another window that is
+    ''' never shown. Its message texts are read here when its Load has not come yet, as at start.
+    ''' </summary>
+    Friend Shared Function shown(ByVal owner As Control) As calculator
+        If owner.InvokeRequired Then
+            Dim window As calculator = Nothing
+            owner.Invoke(New MethodInvoker(Sub() window = shown(owner)))
+            Return window
+        End If
+        If My.Forms.calculator.cur_ver Is Nothing Then My.Forms.calculator.load_msg()
+        Return My.Forms.calculator
+    End Function
+
+    Private Sub calculator_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        rec_timer()
+
+        load_msg()
 
         NotifyIcon1.Text = "ZalvaTix " + My.Settings.Version
         'Calculator language strings
