@@ -21,12 +21,8 @@ Partial Public Class calculator
 
     Private Sub lg()
         Try
-            If lbl1 = True And TextBox1.Text <> "" Then
-                TextBox1.Text = Math.Log10(TextBox1.Text)
-            ElseIf lbl2 = True And TextBox2.Text <> "" Then
-                TextBox2.Text = Math.Log10(TextBox2.Text)
-            ElseIf eq = True And TextBox3.Text <> "" Then
-                TextBox1.Text = TextBox3.Text
+            If eq = True And TextBox3.Text <> "" Then
+                TextBox1.Text = Math.Log10(TextBox3.Text)
                 sym.Text = ""
                 TextBox2.Text = ""
                 TextBox3.Text = ""
@@ -35,7 +31,11 @@ Partial Public Class calculator
                 val3 = 0
                 lbl1 = True
                 lbl2 = False
-                eq = True
+                eq = False
+            ElseIf lbl1 = True And TextBox1.Text <> "" Then
+                TextBox1.Text = Math.Log10(TextBox1.Text)
+            ElseIf lbl2 = True And TextBox2.Text <> "" Then
+                TextBox2.Text = Math.Log10(TextBox2.Text)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
@@ -261,6 +261,7 @@ Partial Public Class calculator
             eq = False
             lbl1 = True
             lbl2 = False
+            Return
         End If
         If lbl1 = True Then
             If TextBox1.Text = "" Then
@@ -300,6 +301,7 @@ Partial Public Class calculator
             eq = False
             lbl1 = True
             lbl2 = False
+            Return
         End If
         If lbl1 = True Then
             val1 = Math.Pow(Val(TextBox1.Text), My.Settings.Power)

@@ -17,9 +17,8 @@ Partial Public Class calculator
     Public path$
     Public selpath$
     ''' <summary>
-    ''' val2 holds both the second operand and the memory value. mems, meml and memc work on it, and
-    ''' doeq, ce, c, Button42 and the operator subs also set it to 0. Any of those therefore changes
-    ''' what memory recall returns.
+    ''' val2 holds the second operand. The memory value is what TextBox5 (the Memory Screen) shows:
+    ''' mems and memc set it and meml recalls it, so a calculation in between leaves it alone.
     ''' </summary>
     Public val1#
     Public val2#
@@ -223,8 +222,7 @@ Partial Public Class calculator
         val1 = Val(TextBox1.Text)
     End Sub
     Private Sub mems()
-        ' A field showing "Infinity" is not stored. Memory is set to 0 instead, and TextBox5 keeps
-        ' its old text.
+        ' A field showing "Infinity" is not stored, and TextBox5 keeps its old value.
         If TextBox1.Text = "Infinity" And lbl1 = True Then
             val2 = 0
             Exit Sub
@@ -237,12 +235,11 @@ Partial Public Class calculator
         End If
         Try
             ' The order of preference is the shown result, then the first operand, then the
-            ' second. This path returns before TextBox5 is updated.
+            ' second.
             If eq = True And TextBox3.Text <> "" Then
                 ' Assigning text to a Double converts it using the current culture. Text that is
                 ' not a number throws, and the Catch below reports it.
                 val2 = TextBox3.Text
-                Exit Sub
             Else
                 If lbl1 = True And TextBox1.Text <> "" Then
                     val2 = TextBox1.Text
@@ -271,10 +268,10 @@ Partial Public Class calculator
             eq = False
         End If
         If lbl1 = False And lbl2 = True Then
-            TextBox2.Text = val2
+            TextBox2.Text = TextBox5.Text
         End If
         If lbl1 = True And lbl2 = False Then
-            TextBox1.Text = val2
+            TextBox1.Text = TextBox5.Text
         End If
     End Sub
 
@@ -341,7 +338,7 @@ Partial Public Class calculator
         End Try
 when_done:
         ' These lines run on every path, including the zero-divisor jump. They set result mode and
-        ' zero both operands, which also empties memory because val2 is shared.
+        ' zero both operands.
         lbl1 = True
         lbl2 = False
         eq = True

@@ -120,6 +120,49 @@ Public Class CalculatorTests
     End Sub
 
     <Fact>
+    Public Sub AfterEquals_SignChangesTheResultOnce()
+        Run(Sub()
+                Fresh()
+                Keys("1", "-", "2", "=", "±")
+                Assert.Equal("1", Calc.TextBox1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AfterEquals_PowerRaisesTheResultOnce()
+        Run(Sub()
+                Fresh()
+                Keys("1", "+", "2", "=")
+                Dialogs.Enqueue(Sub(f)
+                                    f.Controls("TextBox1").Text = "2"
+                                    CType(f.Controls("Button1"), Button).PerformClick()
+                                End Sub)
+                Keys("x^y")
+                Assert.Equal("9", Calc.TextBox1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AfterEquals_LogTakesTheResult()
+        Run(Sub()
+                Fresh()
+                Keys("5", "0", "+", "5", "0", "=", "log")
+                Assert.Equal("2", Calc.TextBox1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Memory_KeepsItsValueThroughACalculationAndStoresAResult()
+        Run(Sub()
+                Fresh()
+                Keys("9", "MS", "C", "1", "+", "2", "=", "MR")
+                Assert.Equal("9", Calc.TextBox1.Text)
+                Keys("CE", "4", "2", "+", "4", "2", "=", "MS")
+                Assert.Equal("84", Calc.TextBox5.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Memory_SaveRecallClearAndAns()
         Run(Sub()
                 Fresh()

@@ -50,6 +50,24 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub PowerAndRoot_ClosingTheDialogChangesNothing()
+        Run(Sub()
+                Fresh()
+                Settings.Power = 2
+                Settings.Root = 2
+                Keys("5")
+                For Each key In {"x^y", "y√x"}
+                    Dialogs.Enqueue(Sub(f)
+                                        f.Controls("TextBox1").Text = "3"
+                                        f.Close()
+                                    End Sub)
+                    Keys(key)
+                    Assert.Equal("5", Calc.TextBox1.Text)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Var_AddsTheTypedValueAsksOnRepeatAndSkipsAnEmptyOne()
         Run(Sub()
                 Fresh()
