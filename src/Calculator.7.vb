@@ -330,9 +330,9 @@ Partial Public Class calculator
                         ' the catch block runs.
                         Dim ms As String = fn.Remove(fn.Length - sfn.Length, sfn.Length)
                         ms = ms + "Msg" & " " & sfn
-                        ' The prompt is shown whenever chk_prsnc is True. The message file's path
+                        ' The prompt is shown only when that file exists. The message file's path
                         ' is built from the name pattern "Msg " plus sfn.
-                        If MsgBox(detect_msg, MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                        If My.Computer.FileSystem.FileExists(ms) AndAlso MsgBox(detect_msg, MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                             imp_msg(ms, "Msg" & " " & sfn, True, False)
                             ' import message lang file
                         End If

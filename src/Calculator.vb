@@ -77,13 +77,6 @@ Partial Public Class calculator
                             If lneinped = "Variables" Then Exit While Else TextBox4.Text += lneinped + vbNewLine
                         End If
                     End While
-                    If TextBox1.Text = String.Empty = False Then
-                        Dim rl As List(Of String) = TextBox4.Lines.ToList
-                        ' Every line was appended with a trailing newline, so Lines ends with an
-                        ' empty entry; this drops it.
-                        rl.RemoveAt(rl.Count - 1)
-                        TextBox4.Lines = rl.ToArray
-                    End If
                     Dim rdlne As String
                     While sr.EndOfStream = False
                         rdlne = sr.ReadLine
@@ -110,7 +103,7 @@ Partial Public Class calculator
     Public Sub addentry(ByVal a As String)
         ' The five items form a most-recent list. A new path shifts every item down one slot, and
         ' the text in EmptyToolStripMenuItem4 is dropped.
-        If EmptyToolStripMenuItem4.Text.Contains(OpenFileDialog1.FileName) = False And EmptyToolStripMenuItem3.Text.Contains(OpenFileDialog1.FileName) = False And EmptyToolStripMenuItem2.Text.Contains(OpenFileDialog1.FileName) = False And EmptyToolStripMenuItem1.Text.Contains(OpenFileDialog1.FileName) = False And EmptyToolStripMenuItem.Text.Contains(OpenFileDialog1.FileName) = False Then
+        If EmptyToolStripMenuItem4.Text.Contains(a) = False And EmptyToolStripMenuItem3.Text.Contains(a) = False And EmptyToolStripMenuItem2.Text.Contains(a) = False And EmptyToolStripMenuItem1.Text.Contains(a) = False And EmptyToolStripMenuItem.Text.Contains(a) = False Then
             EmptyToolStripMenuItem4.Text = EmptyToolStripMenuItem3.Text
             EmptyToolStripMenuItem3.Text = EmptyToolStripMenuItem2.Text
             EmptyToolStripMenuItem2.Text = EmptyToolStripMenuItem1.Text
@@ -152,6 +145,7 @@ Partial Public Class calculator
                     My.Computer.FileSystem.WriteAllText(selpath, My.Computer.FileSystem.ReadAllText(selpath).ToString + vbNewLine + i.ToString, False)
                 Next
                 saved = True
+                savedexit = True
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try

@@ -682,10 +682,8 @@ when_done:
                 If saved = False Then
                     Select Case MsgBox(savelog, vbYesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Confirmation")
                         Case vbYes
-                            ' End stops the whole application right after saving, so choosing Yes
-                            ' never reaches the open call below.
+                            ' Yes saves the log first, then the chosen file opens below.
                             save()
-                            End
                     End Select
                     open(EmptyToolStripMenuItem2.Text)
                 Else
@@ -734,7 +732,6 @@ when_done:
                     Select Case MsgBox(savelog, vbYesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Confirmation")
                         Case vbYes
                             save()
-                            End
                     End Select
                     open(EmptyToolStripMenuItem.Text)
                 Else

@@ -25,10 +25,9 @@ Partial Public Class calculator
                     Select Case MsgBox(savelog, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Confirmation")
                         Case MsgBoxResult.Yes
                             save()
-                            End
                     End Select
-                    ' Reached when the prompt is answered No. The GoTo skips the second open call
-                    ' below, so the file is opened only once.
+                    ' Reached after either answer. The GoTo skips the second open call below, so
+                    ' the file is opened only once.
                     open(EmptyToolStripMenuItem1.Text)
                     GoTo 10
                 End If
@@ -57,7 +56,6 @@ Partial Public Class calculator
                     Select Case MsgBox(savelog, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Confirmation")
                         Case MsgBoxResult.Yes
                             save()
-                            End
                     End Select
                     open(EmptyToolStripMenuItem3.Text)
                     GoTo 20
@@ -87,7 +85,6 @@ Partial Public Class calculator
                     Select Case MsgBox(savelog, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Confirmation")
                         Case MsgBoxResult.Yes
                             save()
-                            End
                     End Select
                     open(EmptyToolStripMenuItem4.Text)
                     GoTo 30
@@ -503,6 +500,7 @@ Partial Public Class calculator
         Button40.Text = "Add Result"
         Button25.Text = "Cosine"
         Button24.Text = "Sine"
+        Button22.Text = "Tangent"
         ToolStripButton3.Text = "Help"
         CopyToolStripMenuItem.Text = "Copy"
         CopyToolStripMenuItem1.Text = "Copy"
@@ -526,6 +524,8 @@ Partial Public Class calculator
         openmenu.Text = "Open"
         opentool.Text = "Open"
         recenttool.Text = "Recent"
+        ToolStripMenuItem5.Text = "Import A Language File"
+        AddAMessageBoxTranslationToolStripMenuItem.Text = "Add A Message Box Translation"
         clearrecent.Text = "Clear"
         savebutton.Text = "Save"
         SaveToolStripMenuItem.Text = "Save"
@@ -544,6 +544,7 @@ Partial Public Class calculator
         vardel.Text = "Delete Selected"
         varclear.Text = "Clear"
         functionsmenu.Text = "Operators/Functions"
+        miscmenu.Text = "Misc."
         trigomenu.Text = "Trigonometry"
         pitool.Text = "Insert π"
         pi2tool.Text = "Insert π/2"
@@ -597,6 +598,10 @@ Partial Public Class calculator
         Options.ComboBox2.Items.Add("Backup/Restore")
         Options.ComboBox2.Items.Add("File Recovery")
         Options.Label1.Text = "Language:"
+        Options.Button9.Text = "Add A Message Box Translation"
+        Options.Label3.Text = "Save every"
+        Options.Label4.Text = "milliseconds"
+        Options.CheckBox6.Text = "Enable File Recovery"
         'unicon
         Unicon.Text = "ZenvaVel Unit Converter"
         Unicon.Label1.Text = "Conversion Type:"

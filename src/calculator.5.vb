@@ -466,12 +466,11 @@ Partial Public Class calculator
 
         'Checks if the commandline parameter is a valid VBT file
         Dim CmdLine As String = Microsoft.VisualBasic.Command
-        If CmdLine <> String.Empty Then 'checks if there was any paramters passed into the application to DIM Reader As IO.StreamReader
+        If CmdLine <> String.Empty Then 'checks if there was any paramters passed into the application
             ' Quotes are removed so a path with spaces passed as "my file.vbtlog" becomes my
             ' file.vbtlog. Command returns the whole argument string, so several arguments would
             ' form one path.
             Dim CmdFile As String = CmdLine.Replace("""", "")
-            Dim Reader As New IO.StreamReader(CmdFile)
             Try
                 open(CmdFile)
             Catch ex As Exception

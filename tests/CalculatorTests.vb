@@ -12,6 +12,30 @@ Public Class CalculatorTests
         Return IO.Path.Combine(IO.Path.GetTempPath(), name)
     End Function
 
+    Private Shared Function LogFile(ByVal name As String, ByVal ParamArray lines() As String) As String
+        Dim file = TempFile(name)
+        IO.File.WriteAllText(file, String.Join(vbNewLine, {"Validation certificate: *.vbtlog file = true"}.Concat(lines).Concat({"Variables"})))
+        Return file
+    End Function
+
+    <Runtime.InteropServices.DllImport("__Internal")>
+    Private Shared Function mono_runtime_set_main_args(ByVal argc As Integer, ByVal argv() As String) As Integer
+    End Function
+
+    ''' <summary>A new calculator window started as `ZalvaTix.exe file` starts it (Mono's command line is set meanwhile).</summary>
+    Private Shared Function StartedWith(ByVal file As String) As calculator
+        Dim args = Environment.GetCommandLineArgs()
+        mono_runtime_set_main_args(2, {args(0), file})
+        Try
+            Dim window As New calculator()
+            window.Show()
+            window.Hide()
+            Return window
+        Finally
+            mono_runtime_set_main_args(args.Length, args)
+        End Try
+    End Function
+
     <Fact>
     Public Sub Start_SplashHandsOverToTheCalculator()
         Run(Sub()
@@ -303,6 +327,79 @@ Public Class CalculatorTests
                 Calc.ConvertOldvbtlogFileToolStripMenuItem.PerformClick()
                 Assert.StartsWith("Validation certificate: *.vbtlog file = true" & vbNewLine & "2 + 2 = 4", IO.File.ReadAllText(file))
                 Assert.Equal(New String() {"2 + 2 = 4"}, LogLines())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Files_AfterOpenEachNewLogLineStandsOnItsOwnLine()
+        Run(Sub()
+                Fresh()
+                Keys("5")
+                Calc.OpenFileDialog1.FileName = LogFile("zalvatix-open.vbtlog", "2 + 2 = 4")
+                Raise(Calc.OpenFileDialog1, "OnFileOk", New CancelEventArgs())
+                Keys("CE", "1", "+", "1", "=")
+                Assert.Equal("2 + 2 = 4" & vbNewLine & "1 + 1 = 2" & vbNewLine, Calc.TextBox4.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CommandLine_AMissingFileIsReportedAndAnOldFileIsConvertedAndOpened()
+        Run(Sub()
+                Fresh()
+                StartedWith(TempFile("zalvatix-missing.vbtlog"))
+                Assert.Contains(Messages, Function(m) m.Contains("zalvatix-missing.vbtlog"))
+                Dim file = TempFile("zalvatix-cmd-old.vbtlog")
+                IO.File.WriteAllText(file, "3 + 3 = 6" & vbNewLine & "Variables")
+                Answers.Enqueue("Yes")
+                Dim started = StartedWith(file)
+                Assert.Equal("Validation certificate: *.vbtlog file = true" & vbNewLine & "3 + 3 = 6" & vbNewLine & "Variables", IO.File.ReadAllText(file))
+                Assert.Equal("3 + 3 = 6" & vbNewLine, started.TextBox4.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CommandLine_TheFileIsListedInRecent()
+        Run(Sub()
+                Fresh()
+                Dim file = LogFile("zalvatix-cmd-recent.vbtlog", "1 + 2 = 3")
+                Assert.Equal(file, StartedWith(file).EmptyToolStripMenuItem.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Recent_YesSavesTheLogThenOpensTheChosenFile()
+        Run(Sub()
+                Fresh()
+                Calc.selpath = LogFile("zalvatix-current.vbtlog")
+                Calc.EmptyToolStripMenuItem.Text = LogFile("zalvatix-chosen.vbtlog", "7 x 7 = 49")
+                Keys("1", "+", "1", "=")
+                Assert.True(WaitFor(Function() Calc.EmptyToolStripMenuItem.Enabled))
+                Answers.Enqueue("Yes")
+                Calc.EmptyToolStripMenuItem.PerformClick()
+                Assert.Contains("1 + 1 = 2", IO.File.ReadAllText(TempFile("zalvatix-current.vbtlog")))
+                Assert.Equal("1 + 1 = 2" & vbNewLine & "7 x 7 = 49" & vbNewLine, Calc.TextBox4.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Closing_YesSavesToTheKnownFileAndEnds()
+        Run(Sub()
+                Fresh()
+                'A file opened (not saved through Save As) in this window.
+                Dim file = LogFile("zalvatix-close.vbtlog")
+                Calc.selpath = file
+                Calc.savedexit = False
+                Keys("1", "+", "1", "=")
+                'End comes right after the tray icon is hidden: without the icon the way out stops there.
+                Dim icon = Calc.NotifyIcon1
+                Calc.NotifyIcon1 = Nothing
+                Answers.Enqueue("Yes")
+                Try
+                    Assert.Throws(Of NullReferenceException)(Sub() Calc.Close())
+                Finally
+                    Calc.NotifyIcon1 = icon
+                End Try
+                Assert.Contains("1 + 1 = 2", IO.File.ReadAllText(file))
             End Sub)
     End Sub
 

@@ -6,6 +6,16 @@ Public Class OptionsTests
         Return IO.Path.Combine(IO.Path.GetTempPath(), name)
     End Function
 
+    'A language file in import()'s line order.
+    Private Shared Function LanguageFile(ByVal name As String) As String
+        Dim folder = TempFile("zalvatix-lang")
+        IO.Directory.CreateDirectory(folder)
+        Dim lang = IO.Path.Combine(folder, name & ".ini")
+        IO.File.WriteAllLines(lang, {"5.1"}.Concat(Enumerable.Range(1, 107).Select(Function(i) "T" & i)).ToArray)
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, name & ".ini"))
+        Return lang
+    End Function
+
     Private Shared Sub ShowOptions(ByVal drive As Action(Of Options))
         Dialogs.Enqueue(Sub(f) drive(CType(f, Options)))
         Calc.optionbut.PerformClick()
@@ -70,12 +80,9 @@ Public Class OptionsTests
     Public Sub LanguageFiles_ImportedThroughTheOpenMenuAndChosenInOptions()
         Run(Sub()
                 Fresh()
-                'A language file in import()'s line order and a message file in imp_msg()'s.
-                Dim folder = TempFile("zalvatix-lang")
-                IO.Directory.CreateDirectory(folder)
-                Dim lang = IO.Path.Combine(folder, "Test.ini")
-                Dim msgs = IO.Path.Combine(folder, "Msg Test.ini")
-                IO.File.WriteAllLines(lang, {"5.1"}.Concat(Enumerable.Range(1, 107).Select(Function(i) "T" & i)).ToArray)
+                'A language file and a message file in imp_msg()'s line order beside it.
+                Dim lang = LanguageFile("Test")
+                Dim msgs = IO.Path.Combine(IO.Path.GetDirectoryName(lang), "Msg Test.ini")
                 IO.File.WriteAllLines(msgs, {"5.1"}.Concat(Enumerable.Range(1, 41).Select(Function(i) "M" & i)).ToArray)
                 Dim besideProgram = {"Test.ini", "Msg Test.ini"}.Select(Function(n) IO.Path.Combine(Application.StartupPath, n)).ToArray
                 For Each f In besideProgram
@@ -99,6 +106,8 @@ Public Class OptionsTests
                                     o.ListBox1.SelectedItem = "English"
                                     Assert.Equal("Screen", Calc.GroupBox5.Text)
                                     Assert.Equal("Language:", o.Label1.Text)
+                                    Assert.Equal(New String() {"Tangent", "Import A Language File", "Add A Message Box Translation", "Misc.", "Add A Message Box Translation", "Save every", "milliseconds", "Enable File Recovery"},
+                                                 {Calc.Button22.Text, Calc.ToolStripMenuItem5.Text, Calc.AddAMessageBoxTranslationToolStripMenuItem.Text, Calc.miscmenu.Text, o.Button9.Text, o.Label3.Text, o.Label4.Text, o.CheckBox6.Text})
                                     o.ListBox1.SelectedItem = "Test"
                                     Assert.Equal("T2", Calc.GroupBox5.Text)
                                     o.ListBox1.SelectedItem = "English"
@@ -112,6 +121,23 @@ Public Class OptionsTests
                     Next
                     Calc.English()
                     Calc.msg_english()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LanguageFiles_AFileWithoutAMessageFileBesideItAsksNothingAboutOne()
+        Run(Sub()
+                Fresh()
+                Dim lang = LanguageFile("Alt")
+                Try
+                    Calc.OpenFileDialog3.FileName = lang
+                    Raise(Calc.OpenFileDialog3, "OnFileOk", New ComponentModel.CancelEventArgs())
+                    Assert.Equal("Alt", Settings.Language)
+                    Assert.Equal(New String() {"The language file has been successfully imported"}, Messages.ToArray)
+                Finally
+                    IO.File.Delete(IO.Path.Combine(Application.StartupPath, "Alt.ini"))
+                    Calc.English()
                 End Try
             End Sub)
     End Sub

@@ -72,7 +72,7 @@ Friend Module UI
         thread.Join(5000)
     End Sub
 
-    ''' <summary>Starts from a shown calculator with an empty screen, log and variable list.</summary>
+    ''' <summary>Starts from a shown calculator with an empty screen, a closed empty log and an empty variable list.</summary>
     Public Sub Fresh()
         Messages.Clear()
         Answers.Clear()
@@ -80,6 +80,7 @@ Friend Module UI
         If Not Calc.Visible Then Calc.Show()
         Calc.Button18.PerformClick()
         Calc.TextBox4.Text = ""
+        If Calc.res Then Calc.shlog()
         Calc.ListBox1.Items.Clear()
         Calc.TextBox5.Text = "0"
         Calc.saved = True
