@@ -397,6 +397,7 @@ Partial Class calculator
         '
         Me.TextBox5.BackColor = System.Drawing.SystemColors.Window
         Me.TextBox5.ContextMenuStrip = Me.Memo
+        Me.TextBox5.ContextMenu = Nothing
         Me.TextBox5.Location = New System.Drawing.Point(380, 75)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.ReadOnly = True
@@ -675,6 +676,7 @@ Partial Class calculator
         '
         Me.TextBox3.BackColor = System.Drawing.SystemColors.Window
         Me.TextBox3.ContextMenuStrip = Me.TXT3
+        Me.TextBox3.ContextMenu = Nothing
         Me.TextBox3.Location = New System.Drawing.Point(434, 23)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.ReadOnly = True
@@ -685,6 +687,7 @@ Partial Class calculator
         '
         Me.TextBox2.BackColor = System.Drawing.SystemColors.Window
         Me.TextBox2.ContextMenuStrip = Me.TXT2
+        Me.TextBox2.ContextMenu = Nothing
         Me.TextBox2.Location = New System.Drawing.Point(260, 23)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.ReadOnly = True
@@ -695,6 +698,7 @@ Partial Class calculator
         '
         Me.TextBox1.BackColor = System.Drawing.SystemColors.Window
         Me.TextBox1.ContextMenuStrip = Me.TXT1
+        Me.TextBox1.ContextMenu = Nothing
         Me.TextBox1.Location = New System.Drawing.Point(12, 23)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.ReadOnly = True
@@ -1010,6 +1014,7 @@ Partial Class calculator
         '
         Me.TextBox4.BackColor = System.Drawing.SystemColors.Window
         Me.TextBox4.ContextMenuStrip = Me.Logg
+        Me.TextBox4.ContextMenu = Nothing
         Me.TextBox4.Location = New System.Drawing.Point(12, 448)
         Me.TextBox4.Multiline = True
         Me.TextBox4.Name = "TextBox4"

@@ -7,6 +7,10 @@ Public Class Splash
             Return Global.ZalvaTix.calculator.shown(Me)
         End Get
     End Property
+    'Shows the start-up step on the form's own thread: the BackgroundWorkers run on others.
+    Private Sub status(ByVal text As String)
+        Invoke(New MethodInvoker(Sub() Label1.Text = text))
+    End Sub
     Private Sub Splash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Control.CheckForIllegalCrossThreadCalls = False
         If My.Settings.splash = True Then
@@ -28,7 +32,7 @@ Public Class Splash
         Try
             'Deploy Dll
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\WindowsFormsAero.dll") = False Then
-                Label1.Text = "Deploying Dll..."
+                status("Deploying Dll...")
                 Try
                     My.Computer.FileSystem.WriteAllBytes(Application.StartupPath & "\WindowsFormsAero.dll", My.Resources.WindowsFormsAero, False)
                 Catch ex As Exception
@@ -37,7 +41,7 @@ Public Class Splash
             End If
             'Check for updates
             If My.Settings.update = True Then
-                Label1.Text = "Checking for updates..."
+                status("Checking for updates...")
                 If My.Computer.Network.IsAvailable = True Then
                     Try
                         If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") = True Then
@@ -54,9 +58,9 @@ Public Class Splash
                                 If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe") = True Then
                                     My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
                                 End If
-                                Label1.Text = "Downloading the update..."
+                                status("Downloading the update...")
                                 w.DownloadFile(New Uri(My.Settings.UpdateUrl & "Calculator.exe"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
-                                Label1.Text = "Download complete!"
+                                status("Download complete!")
                                 If MsgBox(calculator.download_comp & vbNewLine & calculator.inst, MsgBoxStyle.YesNo + MsgBoxStyle.Information, calculator.download_comp) = vbYes Then
                                     Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
                                     End
@@ -92,7 +96,7 @@ Public Class Splash
                                 'So, now just send the msg
                                 SMTP.Send(Message)
                                 MsgBox(ex.Message, MsgBoxStyle.Critical)
-                                Label1.Text = "Error"
+                                status("Error")
                                 MsgBox(calculator.man_inst, MsgBoxStyle.Information)
                                 Process.Start(My.Settings.UpdateUrl & "calculator.exe")
                             End If
@@ -103,9 +107,11 @@ Public Class Splash
                 End If
                 Threading.Thread.Sleep(100)
             End If
-            Button1.Visible = False
+            'SKIP (Button1) cancelled the update check here and left the rest to BackgroundWorker2
+            If BackgroundWorker1.CancellationPending Then Return
+            Invoke(New MethodInvoker(Sub() Button1.Visible = False))
             If My.Settings.Frst = False Or My.Settings.show = True Then
-                Label1.Text = "Waiting for dialog..."
+                status("Waiting for dialog...")
                 Wizard.ShowDialog()
                 My.Settings.Frst = True
                 My.Settings.show = False
@@ -114,7 +120,7 @@ Public Class Splash
             My.Computer.FileSystem.CreateDirectory("C:\Calculator")
             My.Computer.FileSystem.WriteAllBytes("C:\Calculator\Shell.ico", My.Resources.application_x_rar, False)
             If My.Settings.tips = False Then
-                Label1.Text = "Disabling tips..."
+                status("Disabling tips...")
                 calculator.ToolTip1.Active = False
                 calculator.ToolTip2.Active = False
                 calculator.ToolTip3.Active = False
@@ -132,7 +138,7 @@ Public Class Splash
             End If
             Threading.Thread.Sleep(100)
             If My.Settings.Shell = True Then
-                Label1.Text = "Setting registry values..."
+                status("Setting registry values...")
                 Try
                     My.Computer.Registry.ClassesRoot.CreateSubKey(".vbtlog").SetValue("", "vbtlogfile")
                     My.Computer.Registry.ClassesRoot.CreateSubKey("vbtlogfile").SetValue("", "ZalvaTix log file")
@@ -144,12 +150,12 @@ Public Class Splash
                 Threading.Thread.Sleep(100)
             End If
             My.Settings.Save()
-            Label1.Text = "Initializing..."
+            status("Initializing...")
         Catch ex As Exception
             If ex.Message = "The request was aborted: The request was canceled." Then
 
             Else
-                Label1.Text = "Error"
+                status("Error")
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
             End If
         End Try
@@ -179,21 +185,21 @@ Public Class Splash
     End Sub
 
     Private Sub BackgroundWorker2_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
-        Button1.Visible = False
+        Invoke(New MethodInvoker(Sub() Button1.Visible = False))
         If My.Settings.Frst = False Or My.Settings.show = True Then
             If Wizard.Visible = False Then
-                Label1.Text = "Waiting for dialog..."
+                status("Waiting for dialog...")
                 Wizard.ShowDialog()
             End If
             My.Settings.Frst = True
             My.Settings.show = False
             Process.Start("http://video.example/channel")
         End If
-        Label1.Text = "Deploying icon..."
+        status("Deploying icon...")
         My.Computer.FileSystem.CreateDirectory("C:\Calculator")
         My.Computer.FileSystem.WriteAllBytes("C:\Calculator\Shell.ico", My.Resources.application_x_rar, False)
         If My.Settings.tips = False Then
-            Label1.Text = "Disabling tips..."
+            status("Disabling tips...")
             calculator.ToolTip1.Active = False
             calculator.ToolTip2.Active = False
             calculator.ToolTip3.Active = False
@@ -211,7 +217,7 @@ Public Class Splash
         End If
         Threading.Thread.Sleep(100)
         If My.Settings.Shell = True Then
-            Label1.Text = "Setting registry values..."
+            status("Setting registry values...")
             Try
                 My.Computer.Registry.ClassesRoot.CreateSubKey(".vbtlog").SetValue("", "vbtlogfile")
                 My.Computer.Registry.ClassesRoot.CreateSubKey("vbtlogfile").SetValue("", "ZalvaTix log file")
@@ -226,7 +232,7 @@ Public Class Splash
         If My.Computer.FileSystem.FileExists(Application.StartupPath & "\Languages") = True Then
             My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Languages", "English", False)
         End If
-        Label1.Text = "Initializing..."
+        status("Initializing...")
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -481,6 +481,9 @@ Partial Public Class calculator
         ' The form always opens in the normal window state, whatever state it had before.
         Me.WindowState = FormWindowState.Normal
         Me.Text = "ZalvaTix " + My.Settings.Version
+        ' Mono leaves a tool strip item that the first layout overflowed at its overflow place
+        ' once it fits the strip; a second layout puts it in line.
+        ToolStrip1.PerformLayout()
 
     End Sub
     ''' <summary>

@@ -170,11 +170,15 @@ Partial Public Class calculator
     ''' </summary>
     Private Sub ShowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem.Click
         Me.Show()
+        ' Mono drops TopMost set while the window was hidden: it is set again on the shown window.
+        If TopMost Then TopMost = False : TopMost = True
         NotifyIcon1.Visible = False
         Me.WindowState = FormWindowState.Normal
     End Sub
     Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
         Me.Show()
+        ' Mono drops TopMost set while the window was hidden: it is set again on the shown window.
+        If TopMost Then TopMost = False : TopMost = True
         NotifyIcon1.Visible = False
         Me.WindowState = FormWindowState.Normal
     End Sub

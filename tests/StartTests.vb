@@ -9,6 +9,16 @@ Public Class StartTests
         Assert.True(WaitFor(Function() Calc.Visible And Not Forms.Splash.Visible, 30))
     End Sub
 
+    'A start after the first one (wizard done) with the update check on, from a hidden calculator.
+    Private Shared Sub LaterStartWithUpdateCheck(ByVal splash As Boolean)
+        Fresh()
+        Calc.Hide()
+        Settings.Frst = True
+        Settings.show = False
+        Settings.splash = splash
+        Settings.update = True
+    End Sub
+
     <Fact>
     Public Sub Wizard_FinishStoresTheBoxesAndClosingWithoutFinishDoesNot()
         Run(Sub()
@@ -72,12 +82,7 @@ Public Class StartTests
     <Fact>
     Public Sub Splash_UpdateCheckAtStartOffersANewerVersionWithItsTexts()
         Run(Sub()
-                Fresh()
-                Calc.Hide()
-                Settings.Frst = True
-                Settings.show = False
-                Settings.splash = False
-                Settings.update = True
+                LaterStartWithUpdateCheck(splash:=False)
                 Dim listener = ServiceTests.ServeUpdates(Function() "6.0")
                 Try
                     Answers.Enqueue("No")
@@ -85,6 +90,42 @@ Public Class StartTests
                     Assert.StartsWith("Your current version is5.1" & vbNewLine & "The latest version is6.0" & vbNewLine & "What's new:", Messages(0))
                     Assert.True(Settings.available)
                 Finally
+                    listener.Close()
+                    Settings.update = False
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Splash_SkipDuringASlowUpdateCheckLeavesTheRestToTheOtherWorker()
+        Run(Sub()
+                LaterStartWithUpdateCheck(splash:=True)
+                Dim asked As New Threading.ManualResetEvent(False)
+                Dim skipped As New Threading.ManualResetEvent(False)
+                Dim listener = ServiceTests.ServeUpdates(Function()
+                                                             asked.Set()
+                                                             skipped.WaitOne(10000)
+                                                             Return "5.1"
+                                                         End Function)
+                'The start-up work saves the settings once, from whichever worker does it.
+                Dim ui = Threading.Thread.CurrentThread
+                Dim saves As Integer
+                Dim count As Configuration.SettingsSavingEventHandler = Sub(s, e)
+                                                                     If Threading.Thread.CurrentThread IsNot ui Then Threading.Interlocked.Increment(saves)
+                                                                 End Sub
+                Try
+                    Settings.Save()
+                    AddHandler Settings.SettingsSaving, count
+                    Forms.Splash = Nothing
+                    Forms.Splash.Show()
+                    Assert.True(WaitFor(Function() asked.WaitOne(0), 20))
+                    Forms.Splash.Button1.PerformClick()
+                    Assert.True(WaitFor(Function() Calc.Visible And Not Forms.Splash.BackgroundWorker1.IsBusy And Not Forms.Splash.BackgroundWorker2.IsBusy, 30))
+                    Assert.Equal(1, saves)
+                    Assert.Empty(Messages)
+                Finally
+                    RemoveHandler Settings.SettingsSaving, count
+                    skipped.Set()
                     listener.Close()
                     Settings.update = False
                 End Try
