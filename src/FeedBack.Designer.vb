@@ -124,46 +124,41 @@ Partial Class FeedBack
         '
         'RadioButton1
         '
-        Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(0, 2)
         Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton1.Size = New System.Drawing.Size(72, 20)
         Me.RadioButton1.TabIndex = 8
         Me.RadioButton1.Text = "Very poor"
         '
         'RadioButton2
         '
-        Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(75, 2)
         Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton2.Size = New System.Drawing.Size(46, 20)
         Me.RadioButton2.TabIndex = 9
         Me.RadioButton2.Text = "Poor"
         '
         'RadioButton3
         '
-        Me.RadioButton3.AutoSize = True
         Me.RadioButton3.Location = New System.Drawing.Point(130, 2)
         Me.RadioButton3.Name = "RadioButton3"
-        Me.RadioButton3.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton3.Size = New System.Drawing.Size(50, 20)
         Me.RadioButton3.TabIndex = 10
         Me.RadioButton3.Text = "Good"
         '
         'RadioButton4
         '
-        Me.RadioButton4.AutoSize = True
         Me.RadioButton4.Location = New System.Drawing.Point(190, 2)
         Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton4.Size = New System.Drawing.Size(74, 20)
         Me.RadioButton4.TabIndex = 11
         Me.RadioButton4.Text = "Very good"
         '
         'RadioButton5
         '
-        Me.RadioButton5.AutoSize = True
         Me.RadioButton5.Location = New System.Drawing.Point(275, 2)
         Me.RadioButton5.Name = "RadioButton5"
-        Me.RadioButton5.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton5.Size = New System.Drawing.Size(124, 20)
         Me.RadioButton5.TabIndex = 12
         Me.RadioButton5.Text = "Absolutely awesome"
         '
@@ -189,46 +184,41 @@ Partial Class FeedBack
         '
         'RadioButton6
         '
-        Me.RadioButton6.AutoSize = True
         Me.RadioButton6.Location = New System.Drawing.Point(0, 2)
         Me.RadioButton6.Name = "RadioButton6"
-        Me.RadioButton6.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton6.Size = New System.Drawing.Size(49, 20)
         Me.RadioButton6.TabIndex = 15
         Me.RadioButton6.Text = "Nope"
         '
         'RadioButton7
         '
-        Me.RadioButton7.AutoSize = True
         Me.RadioButton7.Location = New System.Drawing.Point(75, 2)
         Me.RadioButton7.Name = "RadioButton7"
-        Me.RadioButton7.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton7.Size = New System.Drawing.Size(30, 20)
         Me.RadioButton7.TabIndex = 16
         Me.RadioButton7.Text = "1"
         '
         'RadioButton8
         '
-        Me.RadioButton8.AutoSize = True
         Me.RadioButton8.Location = New System.Drawing.Point(130, 2)
         Me.RadioButton8.Name = "RadioButton8"
-        Me.RadioButton8.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton8.Size = New System.Drawing.Size(30, 20)
         Me.RadioButton8.TabIndex = 17
         Me.RadioButton8.Text = "2"
         '
         'RadioButton9
         '
-        Me.RadioButton9.AutoSize = True
         Me.RadioButton9.Location = New System.Drawing.Point(190, 2)
         Me.RadioButton9.Name = "RadioButton9"
-        Me.RadioButton9.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton9.Size = New System.Drawing.Size(30, 20)
         Me.RadioButton9.TabIndex = 18
         Me.RadioButton9.Text = "3"
         '
         'RadioButton10
         '
-        Me.RadioButton10.AutoSize = True
         Me.RadioButton10.Location = New System.Drawing.Point(275, 2)
         Me.RadioButton10.Name = "RadioButton10"
-        Me.RadioButton10.Size = New System.Drawing.Size(78, 20)
+        Me.RadioButton10.Size = New System.Drawing.Size(71, 20)
         Me.RadioButton10.TabIndex = 19
         Me.RadioButton10.Text = "4 or more"
         '

@@ -86,13 +86,10 @@ Public Class Splash
                                 'And a message! :D
                                 Message.Body = "Report from update: " & ex.Message
 
-                                'Now you need some SMTP settings
-                                Dim SMTP As New Net.Mail.SmtpClient("smtp.gmail.com")
-                                SMTP.EnableSsl = True
+                                'Now you need some SMTP settings: host, port and SSL come from the config, as for FeedBack
+                                Dim SMTP As New Net.Mail.SmtpClient()
                                 'Gmail need credentials, so for our email address 
                                 SMTP.Credentials = New System.Net.NetworkCredential("sender@mail.example", "SMTP_PASSWORD_PLACEHOLDER")
-                                'Last thing, the port
-                                SMTP.Port = "587"
                                 'So, now just send the msg
                                 SMTP.Send(Message)
                                 MsgBox(ex.Message, MsgBoxStyle.Critical)

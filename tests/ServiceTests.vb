@@ -3,7 +3,7 @@
 Public Class ServiceTests
 
     ''' <summary>A one-connection SMTP listener on the port the test config names; returns what DATA carried.</summary>
-    Private Shared Function ReceiveMail(ByVal listener As Net.Sockets.TcpListener) As Threading.Tasks.Task(Of String)
+    Friend Shared Function ReceiveMail(ByVal listener As Net.Sockets.TcpListener) As Threading.Tasks.Task(Of String)
         Return Threading.Tasks.Task.Run(Function()
                                             Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
                                                   reader As New IO.StreamReader(stream), writer As New IO.StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}

@@ -97,6 +97,27 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Splash_UpdateCheckAtStartWithTheServerDownMailsAReportThenTellsTheUser()
+        Run(Sub()
+                LaterStartWithUpdateCheck(splash:=False)
+                'The update address, with nothing serving it.
+                ServiceTests.ServeUpdates(Function() "6.0").Close()
+                Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 2526)
+                listener.Start()
+                Try
+                    Dim mail = ServiceTests.ReceiveMail(listener)
+                    StartFromSplash()
+                    Assert.True(mail.Wait(10000))
+                    Assert.Contains("Report from update: ", mail.Result)
+                    Assert.Contains("Please download and install the new version manually", Messages)
+                Finally
+                    listener.Stop()
+                    Settings.update = False
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Splash_SkipDuringASlowUpdateCheckLeavesTheRestToTheOtherWorker()
         Run(Sub()
                 LaterStartWithUpdateCheck(splash:=True)

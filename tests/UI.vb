@@ -78,9 +78,11 @@ Friend Module UI
         Answers.Clear()
         Dialogs.Clear()
         If Not Calc.Visible Then Calc.Show()
-        'The tests save the settings themselves: the window's 5-second save would meet a splash
+        'The tests save the settings themselves: a window's 5-second save would meet a splash
         'worker's save of the same user.config, which Mono writes in place.
-        Calc.Timer2.Stop()
+        For Each window In Application.OpenForms.OfType(Of calculator)()
+            window.Timer2.Stop()
+        Next
         Calc.Button18.PerformClick()
         Calc.TextBox4.Text = ""
         If Calc.res Then Calc.shlog()
