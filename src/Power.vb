@@ -14,7 +14,6 @@ Public Class Power
 
     'Cancel, like the close box: PwrCancel stays set from Load, dop2 sees it, clears it and changes nothing.
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        My.Settings.PwrCancel = True
         Me.Close()
     End Sub
 End Class

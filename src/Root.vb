@@ -14,7 +14,6 @@ Public Class Root
 
     'Cancel, like the close box: RtCancel stays set from Load, dosrt sees it, clears it and changes nothing.
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        My.Settings.RtCancel = True
         Me.Close()
     End Sub
 End Class

@@ -153,20 +153,6 @@ Public Class CalculatorTests
     End Sub
 
     <Fact>
-    Public Sub AfterEquals_PowerRaisesTheResultOnce()
-        Run(Sub()
-                Fresh()
-                Keys("1", "+", "2", "=")
-                Dialogs.Enqueue(Sub(f)
-                                    f.Controls("TextBox1").Text = "2"
-                                    CType(f.Controls("Button1"), Button).PerformClick()
-                                End Sub)
-                Keys("x^y")
-                Assert.Equal("9", Calc.TextBox1.Text)
-            End Sub)
-    End Sub
-
-    <Fact>
     Public Sub AfterEquals_LogTakesTheResult()
         Run(Sub()
                 Fresh()

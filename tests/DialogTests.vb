@@ -50,6 +50,17 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub Power_AfterEqualsRaisesTheResultOnce()
+        Run(Sub()
+                Fresh()
+                Keys("1", "+", "2", "=")
+                Answer("2")
+                Keys("x^y")
+                Assert.Equal("9", Calc.TextBox1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PowerAndRoot_ClosingTheDialogChangesNothing()
         Run(Sub()
                 Fresh()
