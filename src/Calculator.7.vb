@@ -50,12 +50,13 @@ Partial Public Class calculator
                 ' copy, the method exits before anything is read or changed.
                 If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & sfn) And msg Then
                     If MsgBox(reimp & vbNewLine & siden, MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation) = MsgBoxResult.Yes Then
-                        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\" & sfn)
+                        ' A file chosen in the startup folder is that copy itself: it stays and is read in place.
+                        If My.Computer.FileSystem.GetParentPath(fn) <> Application.StartupPath Then My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\" & sfn)
                     Else
                         Exit Sub
                     End If
                 End If
-                If msg Then
+                If msg And My.Computer.FileSystem.GetParentPath(fn) <> Application.StartupPath Then
                     ' sfn is the target name in the startup folder, so the copy is saved beside
                     ' the program under the same file name.
                     My.Computer.FileSystem.CopyFile(fn, Application.StartupPath & "\" & sfn)
@@ -172,9 +173,7 @@ Partial Public Class calculator
                 addtool.Text = Button35.Text
                 addftool.Text = Button38.Text
                 addstool.Text = Button39.Text
-                ' Button34's text is never read in this method, so addrtool gets whatever Button34
-                ' already shows.
-                addrtool.Text = Button34.Text
+                addrtool.Text = Button40.Text
                 vardel.Text = Button36.Text
                 varclear.Text = Button37.Text
                 ' functionmenu section

@@ -573,19 +573,18 @@ Partial Public Class calculator
     Private Sub docomma()
         If eq = True Then
             eq = False
-            ' CDbl follows the current culture and throws on text it cannot parse, unlike Val,
-            ' which the other methods use.
-            val1 = CDbl(TextBox3.Text)
-            TextBox1.Text = TextBox3.Text
+            ' Val, as the other methods use, reads "MATH ERROR" as 0, which is shown in its place.
+            val1 = Val(TextBox3.Text)
+            TextBox1.Text = val1
             TextBox2.Text = ""
             TextBox3.Text = ""
             val2 = 0
             sym.Text = ""
         End If
         If lbl1 = True Then
-            ' Assigning a Double to Text formats it with the current culture, so a result may
-            ' already carry a comma as its separator. Either character counts as present, and only
-            ' "." is appended because Val reads only "." as the decimal point.
+            ' Assigning a Double to Text writes "." as its separator (calculator_Load sets the
+            ' number format). Either character counts as present, and only "." is appended
+            ' because Val reads only "." as the decimal point.
             If TextBox1.Text.Contains(",") = False And TextBox1.Text.Contains(".") = False Then
                 ' A point typed into an empty field becomes "0." rather than a bare ".".
                 If TextBox1.Text = "" Then
@@ -626,9 +625,9 @@ Partial Public Class calculator
                 TextBox1.Text = Val(val1 - val2)
             ElseIf sym.Text = "x" Then
                 TextBox1.Text = Val(val1 * val2)
-            ElseIf sym.Text = "/" And Not TextBox2.Text = "0" Then
+            ElseIf sym.Text = "/" And Not val2 = 0 Then
                 TextBox1.Text = Val(val1 / val2)
-            ElseIf sym.Text = "/" And TextBox2.Text = "0" Then
+            ElseIf sym.Text = "/" And val2 = 0 Then
                 MsgBox(div_zero, MsgBoxStyle.Critical)
                 ' Leaving here keeps both operands and the symbol untouched, so the divisor can be
                 ' corrected and the operator pressed again.
@@ -708,7 +707,7 @@ Partial Public Class calculator
             TextBox1.Text = TextBox3.Text
             TextBox2.Text = ""
             TextBox3.Text = ""
-            val1 = Val(TextBox3.Text)
+            val1 = Val(TextBox1.Text)
             val2 = 0
             sym.Text = "-"
             lbl1 = False
@@ -727,9 +726,9 @@ Partial Public Class calculator
                 TextBox1.Text = Val(val1 - val2)
             ElseIf sym.Text = "x" Then
                 TextBox1.Text = Val(val1 * val2)
-            ElseIf sym.Text = "/" And Not TextBox2.Text = "0" Then
+            ElseIf sym.Text = "/" And Not val2 = 0 Then
                 TextBox1.Text = Val(val1 / val2)
-            ElseIf sym.Text = "/" And TextBox2.Text = "0" Then
+            ElseIf sym.Text = "/" And val2 = 0 Then
                 MsgBox(div_zero, MsgBoxStyle.Critical)
                 Exit Sub
             End If

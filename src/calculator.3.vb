@@ -79,9 +79,9 @@ Partial Public Class calculator
                 TextBox1.Text = Val(val1 - val2)
             ElseIf sym.Text = "x" Then
                 TextBox1.Text = Val(val1 * val2)
-            ElseIf sym.Text = "/" And TextBox2.Text <> "0" Then
+            ElseIf sym.Text = "/" And val2 <> 0 Then
                 TextBox1.Text = Val(val1 / val2)
-            ElseIf sym.Text = "/" And TextBox2.Text = "0" Then
+            ElseIf sym.Text = "/" And val2 = 0 Then
                 MsgBox(div_zero, MsgBoxStyle.Critical)
                 Exit Sub
             End If
@@ -175,9 +175,9 @@ Partial Public Class calculator
                 TextBox1.Text = Val(val1 - val2)
             ElseIf sym.Text = "x" Then
                 TextBox1.Text = Val(val1 * val2)
-            ElseIf sym.Text = "/" And TextBox2.Text <> "0" Then
+            ElseIf sym.Text = "/" And val2 <> 0 Then
                 TextBox1.Text = Val(val1 / val2)
-            ElseIf sym.Text = "/" And TextBox2.Text = "0" Then
+            ElseIf sym.Text = "/" And val2 = 0 Then
                 MsgBox(div_zero, MsgBoxStyle.Critical)
                 Exit Sub
             End If

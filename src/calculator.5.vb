@@ -444,6 +444,11 @@ Partial Public Class calculator
     End Function
 
     Private Sub calculator_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The screen fields are read back with Val, which takes "." alone as the decimal point: the
+        ' numbers written into them take it too, whatever the culture's own separator.
+        Dim culture = CType(Threading.Thread.CurrentThread.CurrentCulture.Clone(), Globalization.CultureInfo)
+        culture.NumberFormat = Globalization.CultureInfo.InvariantCulture.NumberFormat
+        Threading.Thread.CurrentThread.CurrentCulture = culture
         rec_timer()
 
         load_msg()

@@ -351,12 +351,13 @@ Partial Public Class calculator
                     If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & sfn) And msg = True Then
                         ' reimp and siden still hold the previously loaded language at this point.
                         If MsgBox(reimp & vbNewLine & siden, MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\" & sfn)
+                            ' A file chosen in the startup folder is that copy itself: it stays and is read in place.
+                            If My.Computer.FileSystem.GetParentPath(fn) <> Application.StartupPath Then My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\" & sfn)
                         Else
                             Exit Sub
                         End If
                     End If
-                    If msg = True Then
+                    If msg = True And My.Computer.FileSystem.GetParentPath(fn) <> Application.StartupPath Then
                         My.Computer.FileSystem.CopyFile(fn, Application.StartupPath & "\" & sfn)
                     End If
                     Dim reader As New StreamReader(fn)

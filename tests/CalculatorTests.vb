@@ -162,6 +162,37 @@ Public Class CalculatorTests
     End Sub
 
     <Fact>
+    Public Sub AfterEquals_MinusTakesTheResultAndThePointTakesAnErrorAsZero()
+        Run(Sub()
+                Fresh()
+                Keys("2", "+", "3", "=", "-")
+                Assert.Equal(5, Calc.val1)
+                Keys("CE", "8", "/", "0", "=", ".")
+                Assert.Equal("0.", Calc.TextBox1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Arithmetic_ChainingKeepsTheFractionUnderACommaCulture()
+        Run(Sub()
+                Fresh()
+                Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                Try
+                    Dim window As New calculator()
+                    window.Show()
+                    For Each key In {window.Button5, window.Button16, window.Button2, window.Button13, window.Button1, window.Button12}
+                        key.PerformClick()
+                    Next
+                    window.Hide()
+                    Assert.Equal("3.5", window.TextBox3.Text)
+                Finally
+                    Threading.Thread.CurrentThread.CurrentCulture = culture
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Memory_KeepsItsValueThroughACalculationAndStoresAResult()
         Run(Sub()
                 Fresh()

@@ -126,6 +126,33 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub LanguageFiles_ReimportingTheCopyBesideTheProgramKeepsIt()
+        Run(Sub()
+                Fresh()
+                Dim lang = LanguageFile("Again")
+                Dim msgs = IO.Path.Combine(Application.StartupPath, "Msg Again.ini")
+                IO.File.Copy(lang, IO.Path.Combine(Application.StartupPath, "Again.ini"))
+                IO.File.WriteAllLines(msgs, {"5.1"}.Concat(Enumerable.Range(1, 41).Select(Function(i) "M" & i)).ToArray)
+                Try
+                    Answers.Enqueue("Yes")
+                    Calc.OpenFileDialog3.FileName = IO.Path.Combine(Application.StartupPath, "Again.ini")
+                    Raise(Calc.OpenFileDialog3, "OnFileOk", New ComponentModel.CancelEventArgs())
+                    Assert.Equal("T2", Calc.GroupBox5.Text)
+                    Answers.Enqueue("Yes")
+                    Calc.OpenFileDialog4.FileName = msgs
+                    Raise(Calc.OpenFileDialog4, "OnFileOk", New ComponentModel.CancelEventArgs())
+                    Assert.Equal("M13", Calc.div_zero)
+                    Assert.True(IO.File.Exists(msgs) And IO.File.Exists(IO.Path.Combine(Application.StartupPath, "Again.ini")))
+                Finally
+                    IO.File.Delete(msgs)
+                    IO.File.Delete(IO.Path.Combine(Application.StartupPath, "Again.ini"))
+                    Calc.English()
+                    Calc.msg_english()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LanguageFiles_AFileWithoutAMessageFileBesideItAsksNothingAboutOne()
         Run(Sub()
                 Fresh()
