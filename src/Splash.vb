@@ -49,7 +49,7 @@ Public Class Splash
                         End If
                         w.DownloadFile(New Uri(My.Settings.UpdateUrl & "Version.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                         'compare
-                        If My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") > My.Settings.Version Then
+                        If New Version(My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt").Trim) > New Version(My.Settings.Version) Then
                             'update available
                             w.DownloadFile(New Uri(My.Settings.UpdateUrl & "changelog.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt")
                             If MsgBox(calculator.cur_ver & My.Settings.Version & vbNewLine & calculator.lat_ver & My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") & vbNewLine & calculator.wts_new & vbNewLine & My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt") & vbNewLine & vbNewLine & calculator.download_conf, MsgBoxStyle.YesNo + MsgBoxStyle.Information) = MsgBoxResult.Yes Then
@@ -86,12 +86,13 @@ Public Class Splash
                                 'And a message! :D
                                 Message.Body = "Report from update: " & ex.Message
 
-                                'Now you need some SMTP settings: host, port and SSL come from the config, as for FeedBack
+                                'Now you need some SMTP settings: host, port, SSL and the account's credentials come from the config, as for FeedBack
                                 Dim SMTP As New Net.Mail.SmtpClient()
-                                'Gmail need credentials, so for our email address 
-                                SMTP.Credentials = New System.Net.NetworkCredential("sender@mail.example", "SMTP_PASSWORD_PLACEHOLDER")
-                                'So, now just send the msg
-                                SMTP.Send(Message)
+                                'So, now just send the msg; the user hears of the update error whether it goes or not
+                                Try
+                                    SMTP.Send(Message)
+                                Catch
+                                End Try
                                 MsgBox(ex.Message, MsgBoxStyle.Critical)
                                 status("Error")
                                 MsgBox(calculator.man_inst, MsgBoxStyle.Information)
@@ -105,7 +106,7 @@ Public Class Splash
                 Threading.Thread.Sleep(100)
             End If
             'SKIP (Button1) cancelled the update check here and left the rest to BackgroundWorker2
-            If BackgroundWorker1.CancellationPending Then Return
+            If BackgroundWorker1.CancellationPending Then e.Cancel = True : Return
             Invoke(New MethodInvoker(Sub() Button1.Visible = False))
             If My.Settings.Frst = False Or My.Settings.show = True Then
                 status("Waiting for dialog...")
@@ -159,6 +160,8 @@ Public Class Splash
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted, BackgroundWorker2.RunWorkerCompleted
+        'BackgroundWorker1 stopped by SKIP hands the rest on to BackgroundWorker2, whose end fades out
+        If e.Cancelled Then BackgroundWorker2.RunWorkerAsync() : Return
         Timer2.Start()
     End Sub
 
@@ -226,7 +229,7 @@ Public Class Splash
             Threading.Thread.Sleep(100)
         End If
         My.Settings.Save()
-        If My.Computer.FileSystem.FileExists(Application.StartupPath & "\Languages") = True Then
+        If My.Computer.FileSystem.FileExists(Application.StartupPath & "\Languages") = False Then
             My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Languages", "English", False)
         End If
         status("Initializing...")
@@ -236,7 +239,8 @@ Public Class Splash
         w.CancelAsync()
         Button1.Visible = False
         BackgroundWorker1.CancelAsync()
-        BackgroundWorker2.RunWorkerAsync()
+        'A running BackgroundWorker1 starts BackgroundWorker2 once it has stopped
+        If BackgroundWorker1.IsBusy = False Then BackgroundWorker2.RunWorkerAsync()
     End Sub
 
     Private Sub Splash_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -36,27 +36,34 @@ Public Class Updates
                 End If
                 d.DownloadFile(New Uri(My.Settings.UpdateUrl & "Version.txt"), _
                                Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
-                Label1.Text = "Checking version..."
-                checktxt()
+                'The form's controls and its message boxes are used on its own thread, not on TXT's
+                Invoke(New MethodInvoker(Sub()
+                                             Label1.Text = "Checking version..."
+                                             checktxt()
+                                         End Sub))
             Else
-                Label1.Text = "No access to internet"
-                MsgBox(calculator.no_int, MsgBoxStyle.Critical)
-                Me.Close()
+                Invoke(New MethodInvoker(Sub()
+                                             Label1.Text = "No access to internet"
+                                             MsgBox(calculator.no_int, MsgBoxStyle.Critical)
+                                             Me.Close()
+                                         End Sub))
             End If
         Catch ex As Exception
-            If ex.Message = "The request was aborted: The request was canceled." Then
-                Me.Close()
-            Else
-                Label1.Text = "Error"
-                MsgBox(ex.Message, MsgBoxStyle.Critical)
-                Me.Close()
-            End If
+            Invoke(New MethodInvoker(Sub()
+                                         If ex.Message = "The request was aborted: The request was canceled." Then
+                                             Me.Close()
+                                         Else
+                                             Label1.Text = "Error"
+                                             MsgBox(ex.Message, MsgBoxStyle.Critical)
+                                             Me.Close()
+                                         End If
+                                     End Sub))
         End Try
     End Sub
     Private Sub checktxt()
         Label1.Text = "Checking version..."
         Try
-            If My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") <= My.Settings.Version Then
+            If New Version(My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt").Trim) <= New Version(My.Settings.Version) Then
                 Label1.Text = "No new version is available"
                 My.Settings.available = False
                 MsgBox(calculator.up_to_date, MsgBoxStyle.Information)
@@ -100,6 +107,13 @@ Public Class Updates
 
     Private Sub download_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles download.DownloadFileCompleted
         If e.Cancelled Then Return
+        'A failed download is no update: the error is shown and nothing is offered
+        If e.Error IsNot Nothing Then
+            Label1.Text = "Error"
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical)
+            Me.Close()
+            Return
+        End If
         ProgressBar1.Value = 100
         Do Until Me.Height = 65
             Me.Height -= 1
@@ -108,27 +122,30 @@ Public Class Updates
     End Sub
 
     Private Sub EXE_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles EXE.DoWork
-        Label1.Text = "Downloading executable..."
-        Try
-            If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe") Then
-                My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
-            End If
-            Do Until Me.Height = 110
-                Me.Height += 1
-            Loop
-            download.DownloadFileAsync(New Uri(My.Settings.UpdateUrl & "Calculator.exe"), _
-                                  Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
-        Catch ex As Exception
-            If ex.Message = "The request was aborted: The request was canceled." Then
-                Me.Close()
-            Else
-                Label1.Text = "Error"
-                MsgBox(ex.Message, MsgBoxStyle.Critical)
-                MsgBox(calculator.man_inst, MsgBoxStyle.Information)
-                Process.Start(My.Settings.UpdateUrl & "calculator.exe")
-                Me.Close()
-            End If
-        End Try
+        'On the form's own thread, as its controls are: the download then reports its progress and end there too
+        Invoke(New MethodInvoker(Sub()
+                                     Label1.Text = "Downloading executable..."
+                                     Try
+                                         If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe") Then
+                                             My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
+                                         End If
+                                         Do Until Me.Height = 110
+                                             Me.Height += 1
+                                         Loop
+                                         download.DownloadFileAsync(New Uri(My.Settings.UpdateUrl & "Calculator.exe"), _
+                                                               Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
+                                     Catch ex As Exception
+                                         If ex.Message = "The request was aborted: The request was canceled." Then
+                                             Me.Close()
+                                         Else
+                                             Label1.Text = "Error"
+                                             MsgBox(ex.Message, MsgBoxStyle.Critical)
+                                             MsgBox(calculator.man_inst, MsgBoxStyle.Information)
+                                             Process.Start(My.Settings.UpdateUrl & "calculator.exe")
+                                             Me.Close()
+                                         End If
+                                     End Try
+                                 End Sub))
     End Sub
     Private Sub checkexe()
         Try

@@ -17,7 +17,7 @@ cp -r "$build"/. "$work/app/"
 cp "$root"/stubs/updates/* "$work/updates/"
 cp "$build/ZalvaTix.exe" "$work/updates/Calculator.exe"
 sed -i -e "s#https://updates.example/Calculator/#http://127.0.0.1:$http_port/#" \
-       -e "s#<network host=\"smtp.gmail.com\" port=\"587\" enableSsl=\"true\" />#<network host=\"127.0.0.1\" port=\"$smtp_port\" enableSsl=\"false\" />#" \
+       -e "s#host=\"smtp.gmail.com\" port=\"587\" enableSsl=\"true\"#host=\"127.0.0.1\" port=\"$smtp_port\" enableSsl=\"false\"#" \
        "$work/app/ZalvaTix.exe.config"
 python3 -m http.server "$http_port" --bind 127.0.0.1 --directory "$work/updates" > "$work/http.log" 2>&1 &
 http_pid=$!

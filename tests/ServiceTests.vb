@@ -75,6 +75,7 @@ Public Class ServiceTests
         serve = Sub(ar)
                     Try
                         Dim ctx = listener.EndGetContext(ar)
+                        If ctx.Request.Url.AbsolutePath.EndsWith("Calculator.exe") Then ctx.Response.StatusCode = 404
                         Dim body = Text.Encoding.UTF8.GetBytes(If(ctx.Request.Url.AbsolutePath.EndsWith("Version.txt"), version(), "Faster keys"))
                         ctx.Response.OutputStream.Write(body, 0, body.Length)
                         ctx.Response.Close()
@@ -90,19 +91,35 @@ Public Class ServiceTests
     Public Sub Updates_ComparesTheServersVersionWithTheProgramsOne()
         Run(Sub()
                 Fresh()
-                Dim version = "5.1"
+                Dim version = "5.1" & vbNewLine
                 Dim listener = ServeUpdates(Function() version)
+                'The form's label changes on the form's own thread only.
+                Dim ui = Threading.Thread.CurrentThread
+                Dim elsewhere As Boolean
+                AddHandler Forms.Updates.Label1.TextChanged, Sub() elsewhere = elsewhere Or Threading.Thread.CurrentThread IsNot ui
+                'A check, once its worker has ended, as before a user's next click.
+                Dim check = Sub()
+                                Calc.ToolStripButton1.PerformClick()
+                                Assert.True(WaitFor(Function() Not Forms.Updates.TXT.IsBusy And Not Forms.Updates.EXE.IsBusy))
+                            End Sub
                 Try
                     Settings.dwnl = False
-                    Calc.ToolStripButton1.PerformClick()
+                    check()
                     Assert.Equal(New String() {"You are up to date"}, Messages.ToArray)
                     Messages.Clear()
-                    version = "6.0"
+                    version = "10.0"
                     Answers.Enqueue("No")
-                    Calc.ToolStripButton1.PerformClick()
+                    check()
                     Assert.Single(Messages)
-                    Assert.StartsWith("Your current version is5.1" & vbNewLine & "The latest version is6.0" & vbNewLine & "What's new:" & vbNewLine & "Faster keys", Messages(0))
+                    Assert.StartsWith("Your current version is5.1" & vbNewLine & "The latest version is10.0" & vbNewLine & "What's new:" & vbNewLine & "Faster keys", Messages(0))
                     Assert.True(Settings.available)
+                    'A download that fails is reported, not offered for install.
+                    Messages.Clear()
+                    Answers.Enqueue("Yes")
+                    check()
+                    Assert.Contains("404", Messages.Last)
+                    Assert.DoesNotContain("Download complete" & vbNewLine & "Would you like to install it now?", Messages)
+                    Assert.False(elsewhere)
                 Finally
                     listener.Close()
                 End Try

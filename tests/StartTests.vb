@@ -83,11 +83,11 @@ Public Class StartTests
     Public Sub Splash_UpdateCheckAtStartOffersANewerVersionWithItsTexts()
         Run(Sub()
                 LaterStartWithUpdateCheck(splash:=False)
-                Dim listener = ServiceTests.ServeUpdates(Function() "6.0")
+                Dim listener = ServiceTests.ServeUpdates(Function() "10.0")
                 Try
                     Answers.Enqueue("No")
                     StartFromSplash()
-                    Assert.StartsWith("Your current version is5.1" & vbNewLine & "The latest version is6.0" & vbNewLine & "What's new:", Messages(0))
+                    Assert.StartsWith("Your current version is5.1" & vbNewLine & "The latest version is10.0" & vbNewLine & "What's new:", Messages(0))
                     Assert.True(Settings.available)
                 Finally
                     listener.Close()
@@ -110,6 +110,9 @@ Public Class StartTests
                     Assert.True(mail.Wait(10000))
                     Assert.Contains("Report from update: ", mail.Result)
                     Assert.Contains("Please download and install the new version manually", Messages)
+                    'The account's password is the config's, not the program's (whose strings are UTF-16).
+                    Dim program = Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(GetType(Splash).Assembly.Location))
+                    Assert.DoesNotContain(String.Join(vbNullChar, "SMTP_PASSWORD_PLACEHOLDER".ToCharArray()), program)
                 Finally
                     listener.Stop()
                     Settings.update = False
@@ -141,6 +144,7 @@ Public Class StartTests
                     Forms.Splash.Show()
                     Assert.True(WaitFor(Function() asked.WaitOne(0), 20))
                     Forms.Splash.Button1.PerformClick()
+                    Assert.False(Forms.Splash.BackgroundWorker2.IsBusy)
                     Assert.True(WaitFor(Function() Calc.Visible And Not Forms.Splash.BackgroundWorker1.IsBusy And Not Forms.Splash.BackgroundWorker2.IsBusy, 30))
                     Assert.Equal(1, saves)
                     Assert.Empty(Messages)
