@@ -329,6 +329,14 @@ Public Class CalculatorTests
                 Assert.Equal(files(0), Calc.EmptyToolStripMenuItem.Text)
                 IO.File.Delete(files(2))
                 Assert.True(WaitFor(Function() Calc.EmptyToolStripMenuItem1.Text = files(1) And Calc.EmptyToolStripMenuItem2.Text = "(Empty)"))
+                'The fourth and the fifth entry: the file opened is the one saved to.
+                Dim more = {"d", "e"}.Select(Function(n) LogFile("zalvatix-recent-" & n & ".vbtlog")).ToArray
+                Calc.EmptyToolStripMenuItem3.Text = more(0)
+                Calc.EmptyToolStripMenuItem4.Text = more(1)
+                Calc.EmptyToolStripMenuItem3.PerformClick()
+                Assert.Equal(more(0), Calc.selpath)
+                Calc.EmptyToolStripMenuItem4.PerformClick()
+                Assert.Equal(more(1), Calc.selpath)
                 Settings.SaveLog = True
             End Sub)
     End Sub
