@@ -14,7 +14,7 @@ Partial Public Class calculator
     ''' recent-file slots whose files are gone, and refreshes the title. Every check repeats each
     ''' tick, so the menu catches up with deleted files within a few ticks.
     ''' </summary>
-    Private Sub tmrRECENT_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         If My.Computer.Keyboard.CtrlKeyDown Then
             uniconbutton.Image = My.Resources.Clock
             uniconbutton.ToolTipText = "Time Converter"
@@ -232,7 +232,7 @@ Partial Public Class calculator
             End If
         End If
     End Sub
-    Private Sub LoadToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadToolStripMenuItem.Click
+    Private Sub LoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadToolStripMenuItem.Click
         meml()
     End Sub
     Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
@@ -286,7 +286,7 @@ Partial Public Class calculator
             Clipboard.SetText(TextBox1.Text)
         End If
     End Sub
-    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseClick, PictureBox3.Click
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseClick, PictureBox3.Click
         shlog()
         If res = True Then
             PictureBox3.Image = My.Resources.Arrow_Down
@@ -305,21 +305,21 @@ Partial Public Class calculator
     ''' Hover uses the "_e" variants of the arrow images. Leaving and releasing restore the plain
     ''' ones, chosen by res.
     ''' </summary>
-    Private Sub PictureBox2_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseEnter
+    Private Sub PictureBox3_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseEnter
         If res = True Then
             PictureBox3.Image = My.Resources.Arrow_Up_e
         Else
             PictureBox3.Image = My.Resources.Arrow_Down_e
         End If
     End Sub
-    Private Sub PictureBox2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseLeave
+    Private Sub PictureBox3_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseLeave
         If res = True Then
             PictureBox3.Image = My.Resources.Arrow_Up
         Else
             PictureBox3.Image = My.Resources.Arrow_Down
         End If
     End Sub
-    Private Sub PictureBox2_Up(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseUp
+    Private Sub PictureBox3_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseUp
         If res = True Then
             PictureBox3.Image = My.Resources.Arrow_Up
         Else

@@ -3,7 +3,7 @@ Partial Public Class calculator
 
     'MenuStrip1 functions
     'about button
-    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aboutbutton.Click
+    Private Sub aboutbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aboutbutton.Click
         About.ShowDialog()
     End Sub
     'help button
@@ -108,7 +108,7 @@ Partial Public Class calculator
         selpath = EmptyToolStripMenuItem.Text
     End Sub
     'clear
-    Private Sub ClearToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearrecent.Click
+    Private Sub clearrecent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearrecent.Click
         EmptyToolStripMenuItem.Text = "(Empty)"
         EmptyToolStripMenuItem1.Text = "(Empty)"
         EmptyToolStripMenuItem2.Text = "(Empty)"
@@ -116,7 +116,7 @@ Partial Public Class calculator
         EmptyToolStripMenuItem4.Text = "(Empty)"
     End Sub
     'open new:
-    Private Sub OpenNewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opentool.Click
+    Private Sub opentool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opentool.Click
         openfile()
     End Sub
     'Save Log:
@@ -177,15 +177,15 @@ Partial Public Class calculator
     'TM#############################################################
     'Init#############################################################
     'save button :
-    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memsave.Click
+    Private Sub memsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memsave.Click
         mems()
     End Sub
     'load button:
-    Private Sub LoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memload.Click
+    Private Sub memload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memload.Click
         meml()
     End Sub
     'clear button:
-    Private Sub ClearToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memclear.Click
+    Private Sub memclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memclear.Click
         memc()
     End Sub
     'Init#############################################################
@@ -193,48 +193,48 @@ Partial Public Class calculator
     'T3##################################################
     'MenuStrip3 function:
     'delete
-    Private Sub DeleteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles deletetool.Click
+    Private Sub deletetool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles deletetool.Click
         del()
     End Sub
     'clear
-    Private Sub ClearToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ctool.Click
+    Private Sub Ctool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ctool.Click
         c()
     End Sub
     'clear all
-    Private Sub ClearAllToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cetool.Click
+    Private Sub cetool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cetool.Click
         ce()
     End Sub
     'Trigonometry:
     'π
-    Private Sub InsertΠToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pitool.Click
+    Private Sub pitool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pitool.Click
         pi1()
     End Sub
     'π/2
-    Private Sub InsertΠ2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi2tool.Click
+    Private Sub pi2tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi2tool.Click
         pi2()
     End Sub
     'π/3
-    Private Sub InsertΠ3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi3tool.Click
+    Private Sub pi3tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi3tool.Click
         pi3()
     End Sub
     'π/4
-    Private Sub InsertΠ4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi4tool.Click
+    Private Sub pi4tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi4tool.Click
         pi4()
     End Sub
     'π/6
-    Private Sub InsertΠ6ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi6tool.Click
+    Private Sub pi6tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi6tool.Click
         pi6()
     End Sub
     'sin
-    Private Sub SinusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sine.Click
+    Private Sub sine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sine.Click
         dosin()
     End Sub
     'cos
-    Private Sub CosinesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cosine.Click
+    Private Sub cosine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cosine.Click
         docos()
     End Sub
     'tan
-    Private Sub TangentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tangent.Click
+    Private Sub tangent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tangent.Click
         dotan()
     End Sub
     'arithmetic :
@@ -276,38 +276,38 @@ Partial Public Class calculator
     'VARIABLES:
     'variables menu:
     'menu for adding
-    Private Sub AddToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addtool.Click
+    Private Sub addtool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addtool.Click
         Var.ShowDialog()
     End Sub
     'first value
-    Private Sub AddFirstValueToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addftool.Click
+    Private Sub addftool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addftool.Click
         addfrst()
     End Sub
     'second value
-    Private Sub AddSecondValueToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addstool.Click
+    Private Sub addstool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addstool.Click
         addsec()
     End Sub
     'result
-    Private Sub AddResultToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addrtool.Click
+    Private Sub addrtool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addrtool.Click
         addres()
     End Sub
     'delete selected
-    Private Sub DeleteSelectedToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vardel.Click
+    Private Sub vardel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vardel.Click
         ' Removes the selected variable. If the list holds duplicates, only the first matching
         ' item is removed.
         ListBox1.Items.Remove(ListBox1.SelectedItem)
     End Sub
     'clear
-    Private Sub ClearToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles varclear.Click
+    Private Sub varclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles varclear.Click
         ListBox1.Items.Clear()
     End Sub
     'log menu:
     'show/hide
-    Private Sub ShowHideToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shlogtool.Click
+    Private Sub shlogtool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shlogtool.Click
         shlog()
     End Sub
     'clear
-    Private Sub ClearToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearlogtool.Click
+    Private Sub clearlogtool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearlogtool.Click
         ' An empty log skips the confirmation entirely.
         If TextBox4.Text = "" Then
         Else
@@ -319,13 +319,13 @@ Partial Public Class calculator
         End If
     End Sub
     'copy all
-    Private Sub CopyAllToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copyalltool.Click
+    Private Sub copyalltool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copyalltool.Click
         Clipboard.Clear()
         Clipboard.SetText(TextBox4.Text)
     End Sub
     'options:
     'unit converter
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uniconbutton.Click
+    Private Sub uniconbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uniconbutton.Click
         ' Holding Ctrl while clicking opens TIme instead of Unicon. Both are shown modeless, while
         ' Options is shown as a modal dialog.
         If My.Computer.Keyboard.CtrlKeyDown Then
@@ -335,7 +335,7 @@ Partial Public Class calculator
         End If
     End Sub
     'option button
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optionbut.Click
+    Private Sub optionbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optionbut.Click
         Options.ShowDialog()
     End Sub
     'UT#############################################################
@@ -349,10 +349,10 @@ Partial Public Class calculator
         End If
     End Sub
     ''' <summary>
-    ''' Despite its name, this handles focus on TextBox3 and TextBox2 and moves it to TextBox1, so
-    ''' keyboard input goes to TextBox1 instead.
+    ''' Moves focus from TextBox3 and TextBox2 to TextBox1, so keyboard input goes to TextBox1
+    ''' instead.
     ''' </summary>
-    Private Sub TextBox1_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub TextBox2And3_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) _
   Handles TextBox3.GotFocus, TextBox2.GotFocus
         TextBox1.Focus()
     End Sub

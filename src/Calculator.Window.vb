@@ -155,7 +155,7 @@ Partial Public Class calculator
     ''' The same handler is attached to every control that can hold focus, so shortcuts work
     ''' wherever the focus is. It does nothing unless the Shortcuts setting is on.
     ''' </summary>
-    Private Sub TextBox5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Button34.KeyPress, ListBox1.KeyPress, Button36.KeyPress, Button35.KeyPress, _
+    Private Sub Shortcuts_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Button34.KeyPress, ListBox1.KeyPress, Button36.KeyPress, Button35.KeyPress, _
              Button37.KeyPress, Button40.KeyPress, Button39.KeyPress, Button38.KeyPress, ToolStrip1.KeyPress, TextBox3.KeyPress, TextBox2.KeyPress, TextBox1.KeyPress, Button41.KeyPress, Button42.KeyPress
         If My.Settings.Shortcuts Then
             ' The three checks below are separate Ifs, not ElseIf, so every set flag handles the
@@ -239,7 +239,7 @@ Partial Public Class calculator
             End If
         End If
     End Sub
-    Private Sub Button25_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Button34.KeyUp, ListBox1.KeyUp, Button36.KeyUp, Button35.KeyUp, _
+    Private Sub Shortcuts_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Button34.KeyUp, ListBox1.KeyUp, Button36.KeyUp, Button35.KeyUp, _
              Button37.KeyUp, Button40.KeyUp, Button39.KeyUp, Button38.KeyUp, ToolStrip1.KeyUp, TextBox3.KeyUp, TextBox2.KeyUp, TextBox1.KeyUp, Button41.KeyUp, Button42.KeyUp
         If My.Settings.Shortcuts Then
             If e.KeyValue = Keys.H Then
@@ -251,7 +251,7 @@ Partial Public Class calculator
             End If
         End If
     End Sub
-    Private Sub calculator_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Button34.KeyDown, ListBox1.KeyDown, Button36.KeyDown, Button35.KeyDown, _
+    Private Sub Shortcuts_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Button34.KeyDown, ListBox1.KeyDown, Button36.KeyDown, Button35.KeyDown, _
              Button37.KeyDown, Button40.KeyDown, Button39.KeyDown, Button38.KeyDown, ToolStrip1.KeyDown, TextBox3.KeyDown, TextBox2.KeyDown, TextBox1.KeyDown, Button41.KeyDown, Button42.KeyDown
         If My.Settings.Shortcuts Then
             ' F1 is checked on its own, so the other key checks below still run after the help
