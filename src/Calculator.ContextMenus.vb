@@ -288,7 +288,7 @@ Partial Public Class calculator
     End Sub
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseClick, PictureBox3.Click
         shlog()
-        If res = True Then
+        If logShown = True Then
             PictureBox3.Image = My.Resources.Arrow_Down
         Else
             PictureBox3.Image = My.Resources.Arrow_Up
@@ -303,24 +303,24 @@ Partial Public Class calculator
     End Sub
     ''' <summary>
     ''' Hover uses the "_e" variants of the arrow images. Leaving and releasing restore the plain
-    ''' ones, chosen by res.
+    ''' ones, chosen by logShown.
     ''' </summary>
     Private Sub PictureBox3_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseEnter
-        If res = True Then
+        If logShown = True Then
             PictureBox3.Image = My.Resources.Arrow_Up_e
         Else
             PictureBox3.Image = My.Resources.Arrow_Down_e
         End If
     End Sub
     Private Sub PictureBox3_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseLeave
-        If res = True Then
+        If logShown = True Then
             PictureBox3.Image = My.Resources.Arrow_Up
         Else
             PictureBox3.Image = My.Resources.Arrow_Down
         End If
     End Sub
     Private Sub PictureBox3_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseUp
-        If res = True Then
+        If logShown = True Then
             PictureBox3.Image = My.Resources.Arrow_Up
         Else
             PictureBox3.Image = My.Resources.Arrow_Down
@@ -343,7 +343,7 @@ Partial Public Class calculator
             If fn.EndsWith(".ini") Then
                 If sfn.StartsWith("Msg ") Then
                     ' Drops the 4-character extension: "Msg French.ini" becomes "Msg French".
-                    Dim nsfn As String = Mid(sfn, 1, Len(sfn) - 4)
+                    Dim langName As String = Mid(sfn, 1, Len(sfn) - 4)
                     ' With msg True, the file is first copied into the startup folder. An existing
                     ' copy is replaced only after a Yes, and No leaves the current texts
                     ' untouched. With msg False, the file is read in place with no copy and no
@@ -375,7 +375,7 @@ Partial Public Class calculator
                     End If
                     ' msg_lang is changed in memory only; this method never calls
                     ' My.Settings.Save.
-                    My.Settings.msg_lang = nsfn
+                    My.Settings.msg_lang = langName
                     ' The remaining 41 lines map one-to-one onto the fields. When the file is
                     ' shorter, ReadLine returns Nothing at end of stream, so the fields past the
                     ' last line become Nothing.
@@ -429,11 +429,11 @@ Partial Public Class calculator
                             ' Strips sfn off fn to keep the folder, then adds sfn without "Msg ".
                             ' For example, "C:\Lang\Msg French.ini" with sfn "Msg French.ini"
                             ' gives "C:\Lang\French.ini".
-                            Dim en_filen = fn.Remove(fn.Length - sfn.Length, sfn.Length)
-                            en_filen = en_filen & sfn.Remove(0, 4)
-                            If My.Computer.FileSystem.FileExists(en_filen) Then
+                            Dim langFile = fn.Remove(fn.Length - sfn.Length, sfn.Length)
+                            langFile = langFile & sfn.Remove(0, 4)
+                            If My.Computer.FileSystem.FileExists(langFile) Then
                                 If MsgBox(detect_trans, MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                                    import(en_filen, sfn.Remove(0, 4), True, False)
+                                    import(langFile, sfn.Remove(0, 4), True, False)
                                 End If
                             End If
                         End If

@@ -64,7 +64,7 @@ Partial Class calculator
         Me.aboutbutton = New System.Windows.Forms.ToolStripButton()
         Me.functionsmenu = New System.Windows.Forms.ToolStripDropDownButton()
         Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FtyftToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MinusToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem11 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem12 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripSeparator()
@@ -502,7 +502,7 @@ Partial Class calculator
         '
         'functionsmenu
         '
-        Me.functionsmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.FtyftToolStripMenuItem, Me.ToolStripMenuItem11, Me.ToolStripMenuItem12, Me.ToolStripMenuItem6, Me.ToolStripMenuItem14, Me.ToolStripSeparator19, Me.ToolStripMenuItem15})
+        Me.functionsmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.MinusToolStripMenuItem, Me.ToolStripMenuItem11, Me.ToolStripMenuItem12, Me.ToolStripMenuItem6, Me.ToolStripMenuItem14, Me.ToolStripSeparator19, Me.ToolStripMenuItem15})
         Me.functionsmenu.Name = "functionsmenu"
         Me.functionsmenu.Text = "Operators/Functions"
         '
@@ -511,10 +511,10 @@ Partial Class calculator
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
         Me.ToolStripMenuItem10.Text = "+"
         '
-        'FtyftToolStripMenuItem
+        'MinusToolStripMenuItem
         '
-        Me.FtyftToolStripMenuItem.Name = "FtyftToolStripMenuItem"
-        Me.FtyftToolStripMenuItem.Text = "-"
+        Me.MinusToolStripMenuItem.Name = "MinusToolStripMenuItem"
+        Me.MinusToolStripMenuItem.Text = "-"
         '
         'ToolStripMenuItem11
         '
@@ -1575,7 +1575,7 @@ Partial Class calculator
     Friend WithEvents aboutbutton As System.Windows.Forms.ToolStripButton
     Friend WithEvents functionsmenu As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FtyftToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MinusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator

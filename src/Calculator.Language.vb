@@ -40,12 +40,12 @@ Partial Public Class calculator
         ' whose name does not end in lowercase ".ini" are ignored without any message.
         Try
             If fn.EndsWith(".ini") Then
-                Dim txt2 As String
+                Dim langName As String
                 ' Using sfn, copy the language to the main application startup directory, then use it.
-                txt2 = sfn
+                langName = sfn
                 ' This drops the last four characters of sfn, so "Deutsch.ini" becomes "Deutsch",
                 ' the name stored as the language setting.
-                txt2 = Mid(txt2, 1, Len(txt2) - 4)
+                langName = Mid(langName, 1, Len(langName) - 4)
                 ' This only runs when msg is True. If the user declines to replace the existing
                 ' copy, the method exits before anything is read or changed.
                 If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & sfn) And msg Then
@@ -63,22 +63,22 @@ Partial Public Class calculator
                 End If
                 'Open the Language File
                 Dim sr As New StreamReader(fn)
-                Dim vm As String
+                Dim langVersion As String
                 'Read First Line (Version Line)
-                vm = sr.ReadLine()
+                langVersion = sr.ReadLine()
                 ' Val reads only the leading number and takes only "." as the decimal point. A
                 ' blank or non-numeric first line gives 0, so it always triggers the "early"
                 ' warning. A version mismatch only warns, and loading carries on.
-                If Val(vm) < My.Settings.Version Then
+                If Val(langVersion) < My.Settings.Version Then
                     ' if the language file version is older than the actual(About) version the message is shown.
                     MsgBox(early, MsgBoxStyle.Exclamation)
-                ElseIf Val(vm) > My.Settings.Version Then
+                ElseIf Val(langVersion) > My.Settings.Version Then
                     ' if the language file version is newer than the actual(About) version the message is shown.
                     MsgBox(newer, MsgBoxStyle.Exclamation)
                 End If
                 ' The language is set again at the end. If reading fails in between, the catch
                 ' block calls English().
-                My.Settings.Language = txt2
+                My.Settings.Language = langName
                 'txt is text variable that stores the title of the form
                 txt = sr.ReadLine()
                 'Update the title of app:
@@ -327,19 +327,19 @@ Partial Public Class calculator
                         ' example, "C:\lang\Deutsch.ini" with "Deutsch.ini" gives "C:\lang\", then
                         ' "C:\lang\Msg Deutsch.ini". If sfn is longer than fn, Remove throws and
                         ' the catch block runs.
-                        Dim ms As String = fn.Remove(fn.Length - sfn.Length, sfn.Length)
-                        ms = ms + "Msg" & " " & sfn
+                        Dim msgFile As String = fn.Remove(fn.Length - sfn.Length, sfn.Length)
+                        msgFile = msgFile + "Msg" & " " & sfn
                         ' The prompt is shown only when that file exists. The message file's path
                         ' is built from the name pattern "Msg " plus sfn.
-                        If My.Computer.FileSystem.FileExists(ms) AndAlso MsgBox(detect_msg, MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                            imp_msg(ms, "Msg" & " " & sfn, True, False)
+                        If My.Computer.FileSystem.FileExists(msgFile) AndAlso MsgBox(detect_msg, MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                            imp_msg(msgFile, "Msg" & " " & sfn, True, False)
                             ' import message lang file
                         End If
                     End If
                 End If
                 ' This is set again after a full read, so the stored language matches the file
                 ' that was just applied.
-                My.Settings.Language = txt2
+                My.Settings.Language = langName
             End If
         Catch ex As Exception
             ' Any failure shows only the exception text and then calls English(). A copy already

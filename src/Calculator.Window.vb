@@ -5,7 +5,7 @@ Partial Public Class calculator
     Inherits System.Windows.Forms.Form
 
     Public savedexit As Boolean
-    Public res As Boolean
+    Public logShown As Boolean
 
     Public ctrl As Boolean
     Public shwn As Boolean
@@ -433,10 +433,10 @@ Partial Public Class calculator
     ''' BackgroundWorkers, on threads where the default instance would be another window that is
     ''' never shown. Its message texts are read here when its Load has not come yet, as at start.
     ''' </summary>
-    Friend Shared Function shown(ByVal owner As Control) As calculator
+    Friend Shared Function shownWindow(ByVal owner As Control) As calculator
         If owner.InvokeRequired Then
             Dim window As calculator = Nothing
-            owner.Invoke(New MethodInvoker(Sub() window = shown(owner)))
+            owner.Invoke(New MethodInvoker(Sub() window = shownWindow(owner)))
             Return window
         End If
         If My.Forms.calculator.cur_ver Is Nothing Then My.Forms.calculator.load_msg()
@@ -595,11 +595,11 @@ Partial Public Class calculator
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         'Resets Infinity, NaN and -Infinity
 
-        'Resets res
+        'Resets logShown
         If Me.Height = 680 Then
-            res = True
+            logShown = True
         ElseIf Me.Height = 425 Then
-            res = False
+            logShown = False
         End If
 
         If TextBox1.Text = "NaN" Or TextBox1.Text = "Infinity" Or TextBox1.Text = "-Infinity" Then : TextBox1.Text = "0"

@@ -67,23 +67,23 @@ Partial Public Class calculator
             Else
                 Try
                     Dim sr As New StreamReader([file])
-                    Dim lneinped As String
+                    Dim logLine As String
                     While sr.EndOfStream = False
-                        lneinped = sr.ReadLine()
+                        logLine = sr.ReadLine()
                         ' Format read here: the header line, then log lines up to a line reading
                         ' "Variables", then one variable per line up to the first blank line.
                         ' Blank lines inside the log part are skipped.
-                        If lneinped <> "Validation certificate: *.vbtlog file = true" And lneinped <> String.Empty Then
-                            If lneinped = "Variables" Then Exit While Else TextBox4.Text += lneinped + vbNewLine
+                        If logLine <> "Validation certificate: *.vbtlog file = true" And logLine <> String.Empty Then
+                            If logLine = "Variables" Then Exit While Else TextBox4.Text += logLine + vbNewLine
                         End If
                     End While
-                    Dim rdlne As String
+                    Dim variable As String
                     While sr.EndOfStream = False
-                        rdlne = sr.ReadLine
-                        If rdlne = String.Empty Then Exit While Else ListBox1.Items.Add(rdlne)
+                        variable = sr.ReadLine
+                        If variable = String.Empty Then Exit While Else ListBox1.Items.Add(variable)
                     End While
                     ' Expands the log panel only when it is collapsed, because shlog toggles.
-                    If TextBox4.Text <> String.Empty And res = False Then
+                    If TextBox4.Text <> String.Empty And logShown = False Then
                         shlog()
                     End If
                     sr.Close()
@@ -100,15 +100,15 @@ Partial Public Class calculator
             MsgBox(invalid, MsgBoxStyle.Critical)
         End If
     End Sub
-    Public Sub addentry(ByVal a As String)
+    Public Sub addentry(ByVal [file] As String)
         ' The five items form a most-recent list. A new path shifts every item down one slot, and
         ' the text in EmptyToolStripMenuItem4 is dropped.
-        If EmptyToolStripMenuItem4.Text.Contains(a) = False And EmptyToolStripMenuItem3.Text.Contains(a) = False And EmptyToolStripMenuItem2.Text.Contains(a) = False And EmptyToolStripMenuItem1.Text.Contains(a) = False And EmptyToolStripMenuItem.Text.Contains(a) = False Then
+        If EmptyToolStripMenuItem4.Text.Contains([file]) = False And EmptyToolStripMenuItem3.Text.Contains([file]) = False And EmptyToolStripMenuItem2.Text.Contains([file]) = False And EmptyToolStripMenuItem1.Text.Contains([file]) = False And EmptyToolStripMenuItem.Text.Contains([file]) = False Then
             EmptyToolStripMenuItem4.Text = EmptyToolStripMenuItem3.Text
             EmptyToolStripMenuItem3.Text = EmptyToolStripMenuItem2.Text
             EmptyToolStripMenuItem2.Text = EmptyToolStripMenuItem1.Text
             EmptyToolStripMenuItem1.Text = EmptyToolStripMenuItem.Text
-            EmptyToolStripMenuItem.Text = a
+            EmptyToolStripMenuItem.Text = [file]
         End If
     End Sub
     Public Sub openfile()
@@ -152,16 +152,16 @@ Partial Public Class calculator
         End If
     End Sub
     Public Sub shlog()
-        ' res is True while the log panel is expanded. Each call switches the form height and
+        ' logShown is True while the log panel is expanded. Each call switches the form height and
         ' moves the arrow to the new bottom edge.
-        If res = True Then
-            res = False
+        If logShown = True Then
+            logShown = False
             Me.Height = 425
             PictureBox3.Location = New Point(0, 334)
             PictureBox3.Image = My.Resources.Arrow_Down
             PictureBox3.Refresh()
-        ElseIf res = False Then
-            res = True
+        ElseIf logShown = False Then
+            logShown = True
             Me.Height = 680
             PictureBox3.Location = New Point(0, 594)
             PictureBox3.Image = My.Resources.Arrow_Up

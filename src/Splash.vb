@@ -1,10 +1,10 @@
 Imports System.Net
 Public Class Splash
-    Public WithEvents w As New WebClient
+    Public WithEvents webClient As New WebClient
     'The shown calculator window: the BackgroundWorkers run on other threads.
     Private ReadOnly Property calculator As calculator
         Get
-            Return Global.ZalvaTix.calculator.shown(Me)
+            Return Global.ZalvaTix.calculator.shownWindow(Me)
         End Get
     End Property
     'Shows the start-up step on the form's own thread: the BackgroundWorkers run on others.
@@ -47,11 +47,11 @@ Public Class Splash
                         If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") = True Then
                             My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                         End If
-                        w.DownloadFile(New Uri(My.Settings.UpdateUrl & "Version.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
+                        webClient.DownloadFile(New Uri(My.Settings.UpdateUrl & "Version.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                         'compare
                         If New Version(My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt").Trim) > New Version(My.Settings.Version) Then
                             'update available
-                            w.DownloadFile(New Uri(My.Settings.UpdateUrl & "changelog.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt")
+                            webClient.DownloadFile(New Uri(My.Settings.UpdateUrl & "changelog.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt")
                             If MsgBox(calculator.cur_ver & My.Settings.Version & vbNewLine & calculator.lat_ver & My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") & vbNewLine & calculator.wts_new & vbNewLine & My.Computer.FileSystem.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt") & vbNewLine & vbNewLine & calculator.download_conf, MsgBoxStyle.YesNo + MsgBoxStyle.Information) = MsgBoxResult.Yes Then
                                 My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                                 My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt")
@@ -59,7 +59,7 @@ Public Class Splash
                                     My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
                                 End If
                                 status("Downloading the update...")
-                                w.DownloadFile(New Uri(My.Settings.UpdateUrl & "Calculator.exe"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
+                                webClient.DownloadFile(New Uri(My.Settings.UpdateUrl & "Calculator.exe"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
                                 status("Download complete!")
                                 If MsgBox(calculator.download_comp & vbNewLine & calculator.inst, MsgBoxStyle.YesNo + MsgBoxStyle.Information, calculator.download_comp) = vbYes Then
                                     Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\update.exe")
@@ -236,7 +236,7 @@ Public Class Splash
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        w.CancelAsync()
+        webClient.CancelAsync()
         Button1.Visible = False
         BackgroundWorker1.CancelAsync()
         'A running BackgroundWorker1 starts BackgroundWorker2 once it has stopped

@@ -2,7 +2,7 @@ Public Class Updates
     'The shown calculator window: the BackgroundWorkers run on other threads.
     Private ReadOnly Property calculator As calculator
         Get
-            Return Global.ZalvaTix.calculator.shown(Me)
+            Return Global.ZalvaTix.calculator.shownWindow(Me)
         End Get
     End Property
     Private Sub Updates_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -34,7 +34,7 @@ Public Class Updates
                 If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt") Then
                     My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                 End If
-                d.DownloadFile(New Uri(My.Settings.UpdateUrl & "Version.txt"), _
+                webClient.DownloadFile(New Uri(My.Settings.UpdateUrl & "Version.txt"), _
                                Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                 'The form's controls and its message boxes are used on its own thread, not on TXT's
                 Invoke(New MethodInvoker(Sub()
@@ -70,7 +70,7 @@ Public Class Updates
                 My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\version.txt")
                 Me.Close()
             Else
-                d.DownloadFile(New Uri(My.Settings.UpdateUrl & "changelog.txt"), _
+                webClient.DownloadFile(New Uri(My.Settings.UpdateUrl & "changelog.txt"), _
                                Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\changelog.txt")
                 Label1.Text = "A new version is available"
                 My.Settings.available = True
@@ -100,7 +100,7 @@ Public Class Updates
     End Sub
 
     Public WithEvents download As New Net.WebClient
-    Public WithEvents d As New Net.WebClient
+    Public WithEvents webClient As New Net.WebClient
     Private Sub download_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles download.DownloadProgressChanged
         ProgressBar1.Value = e.ProgressPercentage
     End Sub
@@ -201,7 +201,7 @@ Public Class Updates
     End Sub
 
     Private Sub Updates_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        d.CancelAsync()
+        webClient.CancelAsync()
         download.CancelAsync()
         TXT.CancelAsync()
         EXE.CancelAsync()

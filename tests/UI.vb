@@ -85,7 +85,7 @@ Friend Module UI
         Next
         Calc.Button18.PerformClick()
         Calc.TextBox4.Text = ""
-        If Calc.res Then Calc.shlog()
+        If Calc.logShown Then Calc.shlog()
         Calc.ListBox1.Items.Clear()
         Calc.TextBox5.Text = "0"
         Calc.saved = True
