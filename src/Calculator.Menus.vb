@@ -456,12 +456,12 @@ Partial Public Class calculator
             ' The file layout is a fixed header line, then the whole log, then a "Variables" line,
             ' then one variable per line. False overwrites any existing file, so this header write
             ' must come before the loop that appends the variables.
-            My.Computer.FileSystem.WriteAllText(selpath, "Validation certificate: *.vbtlog file = true".ToString & vbNewLine & TextBox4.Text.ToString & vbNewLine & "Variables", False)
+            My.Computer.FileSystem.WriteAllText(selpath, "Validation certificate: *.vbtlog file = true" & vbNewLine & TextBox4.Text & vbNewLine & "Variables", False)
             For Each item As Object In ListBox1.Items
                 ' Each variable is appended by reading the whole file back and writing it again
                 ' with one more line, so with 50 variables the file is rewritten 50 times after
                 ' the header write.
-                My.Computer.FileSystem.WriteAllText(selpath, My.Computer.FileSystem.ReadAllText(selpath).ToString & vbNewLine & item.ToString, False)
+                My.Computer.FileSystem.WriteAllText(selpath, My.Computer.FileSystem.ReadAllText(selpath) & vbNewLine & item.ToString, False)
             Next
             ' Reached only when every write succeeded. A failed write leaves saved False, so the
             ' save prompt before opening a recent file still appears.

@@ -548,13 +548,13 @@ Partial Public Class calculator
                 Catch ex As Exception
                 End Try
                 'Creates the recovery file
-                My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData + "\Recovery.vbtlog", "Validation certificate: *.vbtlog file = true".ToString + vbNewLine + TextBox4.Text.ToString + vbNewLine + "Variables", False)
+                My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData + "\Recovery.vbtlog", "Validation certificate: *.vbtlog file = true" + vbNewLine + TextBox4.Text + vbNewLine + "Variables", False)
                 'Writes each variable into the log
                 For Each lbitm In ListBox1.Items
                     ' WriteAllText with False overwrites the file. Each item is therefore appended
                     ' by reading the current text back and writing it out again with the item
                     ' added.
-                    My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData + "\Recovery.vbtlog", My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData + "\Recovery.vbtlog").ToString + vbNewLine + lbitm.ToString, False)
+                    My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData + "\Recovery.vbtlog", My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData + "\Recovery.vbtlog") + vbNewLine + lbitm.ToString, False)
                 Next
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)

@@ -139,10 +139,10 @@ Partial Public Class calculator
                 ' Writes the same layout that open reads, with the header first and "Variables"
                 ' between the log and the variables. The header text must match open and con
                 ' exactly.
-                My.Computer.FileSystem.WriteAllText(selpath, "Validation certificate: *.vbtlog file = true".ToString + vbNewLine + TextBox4.Text.ToString + vbNewLine + "Variables", False)
+                My.Computer.FileSystem.WriteAllText(selpath, "Validation certificate: *.vbtlog file = true" + vbNewLine + TextBox4.Text + vbNewLine + "Variables", False)
                 For Each i In ListBox1.Items
                     ' Each variable goes on its own line after the text already in the file.
-                    My.Computer.FileSystem.WriteAllText(selpath, My.Computer.FileSystem.ReadAllText(selpath).ToString + vbNewLine + i.ToString, False)
+                    My.Computer.FileSystem.WriteAllText(selpath, My.Computer.FileSystem.ReadAllText(selpath) + vbNewLine + i.ToString, False)
                 Next
                 saved = True
                 savedexit = True
