@@ -1,5 +1,5 @@
 Imports System.Math, Microsoft.VisualBasic
-Imports ZalvaTix.Functions, My.Resources, System.IO
+Imports System.IO
 Imports System.Runtime
 Partial Public Class calculator
     Inherits System.Windows.Forms.Form
