@@ -4,23 +4,22 @@ Imports System.Runtime
 Partial Public Class calculator
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' The form uses three fields: TextBox1 holds the first operand, TextBox2 the second and
-    ''' TextBox3 the result. sym shows the pending operator, TextBox4 the log and TextBox5 the
-    ''' memory value.
-    ''' </summary>
-    Public result$
+    ' The form uses three fields: TextBox1 holds the first operand, TextBox2 the second and
+    ' TextBox3 the result. sym shows the pending operator, TextBox4 the log and TextBox5 the
+    ' memory value.
+
     ''' <summary>
     ''' Holds the first operand as text while a chained operation is written to the log.
     ''' </summary>
+    Public result$
     Public log$
     Public path$
     Public selpath$
+    Public val1#
     ''' <summary>
     ''' val2 holds the second operand. The memory value is what TextBox5 (the Memory Screen) shows:
     ''' mems and memc set it and meml recalls it, so a calculation in between leaves it alone.
     ''' </summary>
-    Public val1#
     Public val2#
     Public val3#
     Public exception$
